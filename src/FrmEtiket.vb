@@ -1,0 +1,57 @@
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Views.Base
+Imports DevExpress.XtraGrid.Views.Grid
+Imports ObredexStokForms
+
+Public Class FrmEtiket
+    Dim grid As GridControl
+    Dim View As GridView
+
+    Private Sub FrmEtiket_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Dim Frm As New FrmListStk(False)
+        grid = Frm.GridControl1
+
+        PanelControl1.Controls.Add(grid)
+        grid.Dock = DockStyle.Fill
+        grid.BringToFront()
+
+
+        View = CType(grid.MainView, GridView)
+        ' Opening an already open SqlConnection throws, so the shared connection is closed first;
+        ' it stays open after Fill.
+        If Islemler.Baglan.State = ConnectionState.Open Then
+            Islemler.Baglan.Close()
+        End If
+
+        Islemler.Baglan.Open()
+        Dim objComm As New SqlClient.SqlCommand
+        objComm.Connection = Islemler.Baglan
+
+        objComm.CommandText = "select * from STKKART"
+        Dim objAdp As SqlClient.SqlDataAdapter = New System.Data.SqlClient.SqlDataAdapter(objComm)
+        Dim dt1 As DataTable = New DataTable
+        objAdp.Fill(dt1)
+        grid.DataSource = dt1
+
+        ' Checkbox row selection only takes effect while MultiSelect is enabled.
+        View.OptionsSelection.MultiSelect = True
+        View.OptionsSelection.MultiSelectMode = GridMultiSelectMode.CheckBoxRowSelect
+
+
+    End Sub
+
+    Private Sub BarButtonItem1_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem1.ItemClick
+        Try
+            For i As Integer = 0 To View.DataRowCount - 1
+                ' A null STKKOD cell throws on ToString, and the Catch ends the whole loop without
+                ' notice.
+                Dim Kod = View.GetRowCellValue(i, "STKKOD").ToString
+
+            Next
+
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+End Class

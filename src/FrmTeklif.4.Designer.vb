@@ -1,0 +1,50 @@
+Partial Class FrmTeklif
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents btnYazdir As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnTurkishTeklif As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnEnglishTeklif As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents txtEvrNo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtTar As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtteslimatsekli As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents btnSatirEkle As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSatirSil As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnOtomatikGenislik As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnYukari As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAsagi As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCopy As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDisardanAl As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnYapistir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDisaVer As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSutunSecimi As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDetay As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents StandaloneBarDockControl2 As DevExpress.XtraBars.StandaloneBarDockControl
+    Friend WithEvents GroupControl5 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents GroupControl6 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents Bar3 As DevExpress.XtraBars.Bar
+    Friend WithEvents btnOpsSatirEkle As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnOpsSatirSil As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnOpsOtomatikGenislik As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnOpsSutunSecimi As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents Bar4 As DevExpress.XtraBars.Bar
+    Friend WithEvents btnSarfSatirEkle As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSarfSatirSil As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSarfOtomatikGenislik As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSarfSutunSecimi As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents StandaloneBarDockControl3 As DevExpress.XtraBars.StandaloneBarDockControl
+    Friend WithEvents btnSarfDetay As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtIlce As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl19 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtIl As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtAdr2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl18 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl16 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtUlke As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl15 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl17 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtAdr3 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtAdr1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnOpsDetay As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+End Class
