@@ -216,6 +216,104 @@ WHERE STKOPSTIP='" & i & "' and TEKHARSTKMAMKOD=@StkKod"
     End Sub
 
     ''' <summary>
+    ''' Saves the header into TMACTEKFIS and the lines of the three grids into TMACTEKHAR
+    ''' (TEKHARSTKTIP 0, 1 and 2, numbered in grid order; lines without a stock code are skipped).
+    ''' An empty txtId inserts a new quote and takes its TEKFISID; otherwise the header is updated
+    ''' and its lines replaced. Every stock code passes Sart first, or nothing is written.
+    ''' </summary>
+    Public Sub Kaydet()
+        If Baglan.State = ConnectionState.Open Then Baglan.Close()
+        Baglan.Open()
+        Dim tr As SqlTransaction = Baglan.BeginTransaction
+        Try
+            Dim komut As New SqlCommand("", Baglan, tr)
+            Dim Gridler() As DataTable = {GridControl1.DataSource, GridControl2.DataSource, GridControl3.DataSource}
+            For Each dt As DataTable In Gridler
+                For Each dr As DataRow In dt.Select("TEKHARSTKKOD <> ''")
+                    If Not Sart(komut, dr("TEKHARSTKKOD").ToString.Trim) Then
+                        tr.Rollback() : Baglan.Close() : Exit Sub
+                    End If
+                Next
+            Next
+            With komut.Parameters
+                .AddWithValue("@TAR", CDate(txtTar.EditValue))
+                .AddWithValue("@EVRNO", txtEvrNo.Text)
+                .AddWithValue("@ODEMESEKLI", If(txtOdemeSekli.EditValue, "").ToString)
+                .AddWithValue("@TESLIMATSEKLI", CInt(If(txtteslimatsekli.EditValue, -1)))
+                .AddWithValue("@TESLIMATSURE", txtTeslimatSure.Text)
+                .AddWithValue("@GARANTISURE", txtGarantiSure.Text)
+                .AddWithValue("@CARTIP", If(txtMusteriTip.SelectedItem, "").ToString)
+                .AddWithValue("@CARKOD", txtCarKod.Text)
+                .AddWithValue("@CARUNVAN", txtCarUnvan.Text)
+                .AddWithValue("@YETKILI", txtCarYetkili.Text)
+                .AddWithValue("@EPOSTA", txtEposta.Text)
+                .AddWithValue("@ACIKLAMA", txtAciklama.Text)
+                .AddWithValue("@SATKOD", txtSatKod.Text)
+                .AddWithValue("@KONU", txtKonu.Text)
+                .AddWithValue("@ADR1", txtAdr1.Text)
+                .AddWithValue("@ADR2", txtAdr2.Text)
+                .AddWithValue("@ADR3", txtAdr3.Text)
+                .AddWithValue("@ULKE", txtUlke.Text)
+                .AddWithValue("@IL", txtIl.Text)
+                .AddWithValue("@ILCE", txtIlce.Text)
+                .AddWithValue("@TEL", txtTel.Text)
+                .AddWithValue("@TEL2", txtTel2.Text)
+                .AddWithValue("@TEL3", txtTel3.Text)
+                .AddWithValue("@OZKOD1", txtOzkod1.Text)
+                .AddWithValue("@OZKOD2", txtOzkod2.Text)
+                .AddWithValue("@OZKOD3", txtOzkod3.Text)
+                .AddWithValue("@TIPI", txtTeklifTipi.SelectedIndex)
+                .AddWithValue("@DOVKUR", CDec(If(txtDovKur.EditValue, 0)))
+                .AddWithValue("@DOVKOD", txtDovKod.Text)
+                .AddWithValue("@GECERLILIKSURE", txtGecerlilikSure.Text)
+                .AddWithValue("@SIPREFNO", If(txtSipNo.Text.Trim = "", 0, CInt(txtSipNo.Text)))
+                .AddWithValue("@NOT", txtNot.Text)
+                .AddWithValue("@REVFLAG", If(checkRevizyon.Checked, 1, 0))
+                .AddWithValue("@REVTAR", If(IsDate(txtrevizyontar.EditValue), CDate(txtrevizyontar.EditValue), #1/1/1900#))
+                .AddWithValue("@KULKOD", KulKod)
+            End With
+            If txtId.Text.Trim = "" Then
+                komut.CommandText = "INSERT INTO TMACTEKFIS (TEKFISTAR,TEKFISEVRNO,TEKFISODEMESEKLI,TEKFISTESLIMATSEKLI,TEKFISTESLIMATSURE,TEKFISGARANTISURE,TEKFISCARTIP,TEKFISCARKOD,TEKFISCARUNVAN,TEKFISYETKILI,TEKFISEPOSTA,TEKFISACIKLAMA,TEKFISSATKOD,TEKFISKONU,TEKFISCARADR1,TEKFISCARADR2,TEKFISCARADR3,TEKFISCARULKE,TEKFISCARIL,TEKFISCARILCE,TEKFISCARTEL,TEKFISCARTEL2,TEKFISCARTEL3,TEKFISOZKOD1,TEKFISOZKOD2,TEKFISOZKOD3,TEKFISTIPI,TEKFISDOVKUR,TEKFISDOVKOD,TEKFISGECERLILIKSURE,TEKFISSIPREFNO,TEKFISNOT,TEKFISREVFLAG,TEKFISREVTAR,TEKFISILKKULKOD)
+VALUES (@TAR,@EVRNO,@ODEMESEKLI,@TESLIMATSEKLI,@TESLIMATSURE,@GARANTISURE,@CARTIP,@CARKOD,@CARUNVAN,@YETKILI,@EPOSTA,@ACIKLAMA,@SATKOD,@KONU,@ADR1,@ADR2,@ADR3,@ULKE,@IL,@ILCE,@TEL,@TEL2,@TEL3,@OZKOD1,@OZKOD2,@OZKOD3,@TIPI,@DOVKUR,@DOVKOD,@GECERLILIKSURE,@SIPREFNO,@NOT,@REVFLAG,@REVTAR,@KULKOD);
+SELECT CAST(SCOPE_IDENTITY() AS INT)"
+                komut.Parameters.AddWithValue("@ID", CInt(komut.ExecuteScalar))
+            Else
+                komut.Parameters.AddWithValue("@ID", CInt(txtId.Text))
+                komut.CommandText = "UPDATE TMACTEKFIS SET TEKFISTAR=@TAR,TEKFISEVRNO=@EVRNO,TEKFISODEMESEKLI=@ODEMESEKLI,TEKFISTESLIMATSEKLI=@TESLIMATSEKLI,TEKFISTESLIMATSURE=@TESLIMATSURE,TEKFISGARANTISURE=@GARANTISURE,TEKFISCARTIP=@CARTIP,TEKFISCARKOD=@CARKOD,TEKFISCARUNVAN=@CARUNVAN,TEKFISYETKILI=@YETKILI,TEKFISEPOSTA=@EPOSTA,TEKFISACIKLAMA=@ACIKLAMA,TEKFISSATKOD=@SATKOD,TEKFISKONU=@KONU,TEKFISCARADR1=@ADR1,TEKFISCARADR2=@ADR2,TEKFISCARADR3=@ADR3,TEKFISCARULKE=@ULKE,TEKFISCARIL=@IL,TEKFISCARILCE=@ILCE,TEKFISCARTEL=@TEL,TEKFISCARTEL2=@TEL2,TEKFISCARTEL3=@TEL3,TEKFISOZKOD1=@OZKOD1,TEKFISOZKOD2=@OZKOD2,TEKFISOZKOD3=@OZKOD3,TEKFISTIPI=@TIPI,TEKFISDOVKUR=@DOVKUR,TEKFISDOVKOD=@DOVKOD,TEKFISGECERLILIKSURE=@GECERLILIKSURE,TEKFISSIPREFNO=@SIPREFNO,TEKFISNOT=@NOT,TEKFISREVFLAG=@REVFLAG,TEKFISREVTAR=@REVTAR WHERE TEKFISID=@ID;
+DELETE FROM TMACTEKHAR WHERE TEKHARTEKFISID=@ID"
+                komut.ExecuteNonQuery()
+            End If
+            Dim Alanlar() As String = {"TEKHARSTKKOD", "TEKHARSTKCINS", "TEKHARSTKMAMKOD", "TEKHARMIKTAR", "TEKHARFIYAT", "TEKHARISKYUZ1", "TEKHARTUTAR", "TEKHARESFIYAT", "TEKHARESISKYUZ1", "TEKHARACIKLAMA"}
+            komut.CommandText = "INSERT INTO TMACTEKHAR (TEKHARTEKFISID,TEKHARSTKTIP,TEKHARSIRANO," & String.Join(",", Alanlar) & ") VALUES (@ID,@STKTIP,@SIRANO,@" & String.Join(",@", Alanlar) & ")"
+            komut.Parameters.AddWithValue("@STKTIP", 0)
+            komut.Parameters.AddWithValue("@SIRANO", 0)
+            For Each Alan In Alanlar
+                komut.Parameters.AddWithValue("@" & Alan, DBNull.Value)
+            Next
+            For Tip As Integer = 0 To 2
+                Dim SiraNo As Integer = 0
+                For Each dr As DataRow In Gridler(Tip).Select("TEKHARSTKKOD <> ''")
+                    SiraNo += 1
+                    komut.Parameters("@STKTIP").Value = Tip
+                    komut.Parameters("@SIRANO").Value = SiraNo
+                    For Each Alan In Alanlar
+                        komut.Parameters("@" & Alan).Value = dr(Alan)
+                    Next
+                    komut.ExecuteNonQuery()
+                Next
+            Next
+            tr.Commit()
+            txtId.Text = komut.Parameters("@ID").Value.ToString
+            Bekle = False
+        Catch ex As Exception
+            If tr.Connection IsNot Nothing Then tr.Rollback()
+            Throw
+        Finally
+            Baglan.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Returns True only when STKKOD matches a stock card. Otherwise it shows an error with the
     ''' code and returns False. The caller's command must already have an open connection.
     ''' </summary>

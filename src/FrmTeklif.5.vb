@@ -269,7 +269,7 @@ SELECT TOP 1 * FROM ADRESLER WHERE ADRMODUL='" & ObredexCommon.Obredex.Enums.Mod
     Private Sub BarButtonItem6_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnListe.ItemClick
         Try
 
-            If Obredex.Yetki.ObredexTeklif(Yetki.ObredexTeklif.TeklifDuzenleme, True) = False Then
+            If Yetki.ObredexTeklif(Obredex.Yetki.ObredexTeklif.TeklifDuzenleme, True) = False Then
                 Exit Sub
             End If
 

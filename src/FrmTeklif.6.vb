@@ -237,6 +237,17 @@ Partial Public Class FrmTeklif
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Copies the focused product line as code, a tab and quantity, the form that Yapıştır reads.
+    ''' </summary>
+    Private Sub btnCopy_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnCopy.ItemClick
+        Try
+            Clipboard.SetText(GridView1.GetFocusedRowCellValue("TEKHARSTKKOD").ToString & Chr(9) & GridView1.GetFocusedRowCellValue("TEKHARMIKTAR").ToString & vbCrLf)
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
     Private Sub btnYukari_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYukari.ItemClick
         Try
             Dim grd As New Views.Grid(Me.GridView1)

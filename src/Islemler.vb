@@ -8,6 +8,15 @@ Module Islemler
     Public Msg As New Messages(ObredexCommon.Islemler.ApplicationName)
     Public YetkiTeklif As Boolean = True
     Public MasterName As String = ObredexCommon.Islemler.MasterName
+    Public SirketName As String = ObredexCommon.Islemler.SirketName
+    Public Command As SqlCommand = ObredexCommon.Islemler.Command
+    Public ApplicationName As String = ObredexCommon.Islemler.ApplicationName
+    Public KulKod As String = ObredexCommon.Islemler.KulKod
+    Public KulInfo As KullaniciBilgi = ObredexCommon.Islemler.KulInfo
+    Public KulSevNo As Integer = ObredexCommon.Islemler.KulSevNo
+    Public LayoutPath As String = ObredexCommon.Islemler.LayoutPath
+    Public DtPlasiyerler As DataTable = ObredexCommon.Islemler.DtPlasiyerler
+    Public Ozellikler As SirketOzellik = ObredexCommon.Islemler.Ozellikler
     Private Structure MachineReportConfig
         Property MachineType As String
         Property FolderName As String
@@ -517,11 +526,11 @@ INNER JOIN TMACTEKHAR T2 WITH(NOLOCK) ON (T1.TEKFISID = T2.TEKHARTEKFISID) where
             Dim reportPriceTable As DataTable = PreparePriceReportData(dt)
 
             ' An id with no lines throws here, before any report is built.
-            Dim carKod As String = dt(0)("TEKFISCARKOD")
-            Dim tipi As Boolean = Convert.ToBoolean(dt(0)("TEKFISTIPI"))
-            Dim stkKod As String = dt(0)("TEKHARSTKKOD")
-            Dim sipNo As String = dt(0)("TEKFISSATKOD")
-            Dim carTip As String = dt(0)("TEKFISCARTIP")
+            Dim carKod As String = dt.Rows(0)("TEKFISCARKOD")
+            Dim tipi As Boolean = Convert.ToBoolean(dt.Rows(0)("TEKFISTIPI"))
+            Dim stkKod As String = dt.Rows(0)("TEKHARSTKKOD")
+            Dim sipNo As String = dt.Rows(0)("TEKFISSATKOD")
+            Dim carTip As String = dt.Rows(0)("TEKFISCARTIP")
             'RAPOR OKUTMA
             Dim Tr As New RprTeklif
             Dim Tr2 As New RprFiyat

@@ -45,6 +45,13 @@ Namespace My.Resources
             End Set
         End Property
 
+        Friend ReadOnly Property ResimYok() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("ResimYok", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
         Friend ReadOnly Property addcolumn_16x16() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("addcolumn_16x16", resourceCulture)

@@ -1,0 +1,7 @@
+''' <summary>
+''' Dimension pages: callers set XrPdfContent1.SourceUrl to the Ölçüler PDF.
+''' </summary>
+Public Class RprMachineOlcu
+    Inherits DevExpress.XtraReports.UI.XtraReport
+
+End Class
