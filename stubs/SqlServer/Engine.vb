@@ -7,7 +7,6 @@ Public Class Session
     Public TranCount As Integer
     Public TranDesc As Long
     Public LastId As Object = DBNull.Value
-    Public RowCount As Long
     Public NoCount As Boolean
 End Class
 
@@ -44,45 +43,15 @@ Public Module Db
         Conn = New SqliteConnection("Data Source=" & file & ";Pooling=False")
         Conn.Open()
         Conn.CreateCollation("TRCI", Function(a As String, b As String) TrCmp.Compare(Fold(a), Fold(b), CompareOptions.None))
-        Conn.CreateFunction("like", Function(p As Object, v As Object) LikeFn(p, v, Nothing))
-        Conn.CreateFunction("like", Function(p As Object, v As Object, e As Object) LikeFn(p, v, e))
-        Conn.CreateFunction("TCAST", Function(a As Object()) Conv(a(0), ToStr(a(1)), If(a.Length > 2, a(2), Nothing)))
+        Conn.CreateFunction("like", Function(p As Object, v As Object) LikeFn(p, v))
+        Conn.CreateFunction("TCAST", Function(a As Object()) Conv(a(0), ToStr(a(1))))
         Conn.CreateFunction("TDT", Function(v As Object) As Object
                                        Dim d As DateTime
                                        Return If(ToDate(v, d), d.ToString(DateFmt, Inv), v)
                                    End Function)
         Conn.CreateFunction("GETDATE", Function() DateTime.Now.ToString(DateFmt, Inv))
-        Conn.CreateFunction("SYSDATETIME", Function() DateTime.Now.ToString(DateFmt, Inv))
-        Conn.CreateFunction("DATEADD", Function(p As Object, n As Object, v As Object) As Object
-                                           Dim d As DateTime
-                                           If IsNull(n) OrElse Not ToDate(v, d) Then Return Nothing
-                                           Return DateAdd(ToStr(p), ToDec(n), d).ToString(DateFmt, Inv)
-                                       End Function)
-        Conn.CreateFunction("DATEDIFF", Function(p As Object, x As Object, y As Object) As Object
-                                            Dim a, b As DateTime
-                                            If Not ToDate(x, a) OrElse Not ToDate(y, b) Then Return Nothing
-                                            Return DateDiff(ToStr(p), a, b)
-                                        End Function)
-        Conn.CreateFunction("DATEPART", Function(p As Object, v As Object) DatePart(ToStr(p), v))
-        Conn.CreateFunction("YEAR", Function(v As Object) DatePart("year", v))
-        Conn.CreateFunction("MONTH", Function(v As Object) DatePart("month", v))
-        Conn.CreateFunction("DAY", Function(v As Object) DatePart("day", v))
         Conn.CreateFunction("LEN", Function(v As Object) If(IsNull(v), Nothing, CObj(CLng(ToStr(v).TrimEnd(" "c).Length))))
-        Conn.CreateFunction("CHARINDEX", Function(a As Object()) As Object
-                                             If IsNull(a(0)) OrElse IsNull(a(1)) Then Return Nothing
-                                             Dim st = If(a.Length > 2 AndAlso Not IsNull(a(2)), Math.Max(CInt(ToDec(a(2))) - 1, 0), 0)
-                                             Dim h = Fold(ToStr(a(1)))
-                                             Return CLng(If(st > h.Length, -1, h.IndexOf(Fold(ToStr(a(0))), st, StringComparison.Ordinal)) + 1)
-                                         End Function)
-        Conn.CreateFunction("TLEFT", Function(v As Object, n As Object) If(IsNull(v), Nothing, CObj(New String(ToStr(v).Take(CInt(ToDec(n))).ToArray()))))
-        Conn.CreateFunction("TRIGHT", Function(v As Object, n As Object) As Object
-                                          If IsNull(v) Then Return Nothing
-                                          Dim s = ToStr(v)
-                                          Return s.Substring(Math.Max(0, s.Length - CInt(ToDec(n))))
-                                      End Function)
         Conn.CreateFunction("SCOPE_IDENTITY", Function() Cur.LastId)
-        Conn.CreateFunction("ROWCOUNT_", Function() Cur.RowCount)
-        Conn.CreateFunction("TRANCOUNT_", Function() CLng(Cur.TranCount))
         Exec0("PRAGMA synchronous=NORMAL")
         Refresh()
     End Sub
@@ -97,7 +66,7 @@ Public Module Db
 
     ''' <summary>Reloads the column catalogue from the tables' declared types.</summary>
     Public Sub Refresh()
-        Cols.Clear() : TableCols.Clear() : Identity.Clear()
+        Cols.Clear()
         Dim tables As New List(Of String)
         Using c = Conn.CreateCommand()
             c.CommandText = "SELECT name FROM sqlite_master WHERE type = 'table' AND substr(name, 1, 7) <> 'sqlite_'"
@@ -106,16 +75,11 @@ Public Module Db
             End Using
         End Using
         For Each t In tables
-            Dim l As New List(Of String)
-            TableCols(t) = l
             Using c = Conn.CreateCommand()
                 c.CommandText = "PRAGMA table_info(""" & t & """)"
                 Using r = c.ExecuteReader()
                     While r.Read()
-                        Dim n = r.GetString(1), ty = r.GetString(2)
-                        l.Add(n)
-                        If ty = "INTEGER" AndAlso r.GetInt64(5) = 1 Then Identity(t) = n
-                        If Not Cols.ContainsKey(n) Then Cols(n) = NormType(ty)
+                        If Not Cols.ContainsKey(r.GetString(1)) Then Cols(r.GetString(1)) = NormType(r.GetString(2))
                     End While
                 End Using
             End Using
@@ -179,14 +143,9 @@ Public Module Db
     End Function
 
     Function Run(s As Session, st As List(Of Tok)) As Result
-        Dim its As List(Of Item) = Nothing, assign = False
+        Dim its As List(Of Item) = Nothing
         FixOps(st, s.VarTypes)
-        If st(0).Kw("SELECT") Then
-            its = Items(st, 0, s.VarTypes)
-            For k = its.Count - 1 To 0 Step -1
-                If its(k).Var IsNot Nothing Then st.RemoveRange(its(k).A - 2, 2) : assign = True
-            Next
-        End If
+        If st(0).Kw("SELECT") Then its = Items(st, 0, s.VarTypes)
         FixTop(st)
         If st(0).Kw("INSERT") Then FixInsert(st)
         FixFuncs(st)
@@ -216,17 +175,7 @@ Public Module Db
                 s.LastId = c.ExecuteScalar()
             End Using
         End If
-        s.RowCount = If(r.Rows IsNot Nothing, r.Rows.Count, Math.Max(r.Count, 0))
         If r.Rows Is Nothing Then Return r
-        If assign Then
-            If r.Rows.Count > 0 Then
-                Dim k = 0
-                For Each it In its.Where(Function(x) x.Var IsNot Nothing)
-                    s.Vars(it.Var) = Conv(r.Rows.Last()(its.IndexOf(it)), PType(s.VarTypes, it.Var))
-                Next
-            End If
-            Return Nothing
-        End If
         If r.Cmd = &HC1 OrElse r.Cmd = 0 OrElse r.Count < 0 Then r.Count = r.Rows.Count
         OutTypes(r, its)
         Return r
@@ -305,10 +254,6 @@ Public Module Db
             Dim trig As New List(Of String)
             Exec0(CreateTable(st, trig))
             For Each t In trig : Exec0(t) : Next
-        ElseIf st(0).Kw("ALTER") AndAlso st.Count > 4 AndAlso st(1).Kw("TABLE") AndAlso st(3).Kw("ADD") AndAlso Not st(4).Kw("CONSTRAINT", "PRIMARY", "FOREIGN", "UNIQUE", "CHECK") Then
-            For Each p In Parts(st, 4, st.Count - 1)
-                Exec0("ALTER TABLE " & Emit({st(2)}) & " ADD COLUMN " & ColDef(st.GetRange(p(0), p(1) - p(0) + 1), False, False))
-            Next
         ElseIf st(0).Kw("TRUNCATE") Then
             Exec0("DELETE FROM " & Emit({st(2)}))
         Else
@@ -338,31 +283,13 @@ Public Module Db
         Return New String(a)
     End Function
 
-    Function LikeFn(p As Object, v As Object, esc As Object) As Object
+    ''' <summary>T-SQL LIKE (% and _) on the folded text.</summary>
+    Function LikeFn(p As Object, v As Object) As Object
         If IsNull(p) OrElse IsNull(v) Then Return Nothing
-        Dim key = ToStr(p) & ChrW(1) & ToStr(esc), rx As Regex = Nothing
-        If Not LikeCache.TryGetValue(key, rx) Then
-            Dim ps = Fold(ToStr(p)), e = If(IsNull(esc), ChrW(0), ToStr(esc)(0)), sb As New StringBuilder("^")
-            Dim i = 0
-            While i < ps.Length
-                Dim c = ps(i)
-                If c = e AndAlso i + 1 < ps.Length Then
-                    i += 1 : sb.Append(Regex.Escape(ps(i).ToString()))
-                ElseIf c = "%"c Then
-                    sb.Append(".*")
-                ElseIf c = "_"c Then
-                    sb.Append("."c)
-                ElseIf c = "["c AndAlso ps.IndexOf("]"c, i + 1) > i Then
-                    Dim j = ps.IndexOf("]"c, i + 1), body = ps.Substring(i + 1, j - i - 1)
-                    sb.Append("["c).Append(If(body.StartsWith("^"), "^" & body.Substring(1).Replace("\", "\\"), body.Replace("\", "\\"))).Append("]"c)
-                    i = j
-                Else
-                    sb.Append(Regex.Escape(c.ToString()))
-                End If
-                i += 1
-            End While
-            rx = New Regex(sb.Append("$").ToString(), RegexOptions.Singleline)
-            LikeCache(key) = rx
+        Dim rx As Regex = Nothing
+        If Not LikeCache.TryGetValue(ToStr(p), rx) Then
+            rx = New Regex("^" & Regex.Escape(Fold(ToStr(p))).Replace("%", ".*").Replace("_", ".") & "$", RegexOptions.Singleline)
+            LikeCache(ToStr(p)) = rx
         End If
         Return If(rx.IsMatch(Fold(ToStr(v))), 1L, 0L)
     End Function
@@ -415,69 +342,8 @@ Public Module Db
         Return ParseDate(ToStr(v), d)
     End Function
 
-    Function Part(p As String) As String
-        Select Case p.ToLowerInvariant()
-            Case "year", "yy", "yyyy" : Return "y"
-            Case "quarter", "qq", "q" : Return "q"
-            Case "month", "mm", "m" : Return "m"
-            Case "week", "wk", "ww" : Return "w"
-            Case "hour", "hh" : Return "h"
-            Case "minute", "mi", "n" : Return "n"
-            Case "second", "ss", "s" : Return "s"
-            Case "millisecond", "ms" : Return "ms"
-            Case "weekday", "dw" : Return "dw"
-        End Select
-        Return "d"
-    End Function
-
-    Function DateAdd(p As String, n As Decimal, d As DateTime) As DateTime
-        Dim i = CInt(Math.Truncate(n))
-        Select Case Part(p)
-            Case "y" : Return d.AddYears(i)
-            Case "q" : Return d.AddMonths(3 * i)
-            Case "m" : Return d.AddMonths(i)
-            Case "w" : Return d.AddDays(7 * i)
-            Case "h" : Return d.AddHours(i)
-            Case "n" : Return d.AddMinutes(i)
-            Case "s" : Return d.AddSeconds(i)
-            Case "ms" : Return d.AddMilliseconds(i)
-        End Select
-        Return d.AddDays(i)
-    End Function
-
-    Function DateDiff(p As String, a As DateTime, b As DateTime) As Long
-        Select Case Part(p)
-            Case "y" : Return b.Year - a.Year
-            Case "q" : Return (b.Year - a.Year) * 4 + (b.Month - 1) \ 3 - (a.Month - 1) \ 3
-            Case "m" : Return (b.Year - a.Year) * 12 + b.Month - a.Month
-            Case "w" : Return CLng(Math.Floor((b.Date.AddDays(-CInt(b.DayOfWeek)) - a.Date.AddDays(-CInt(a.DayOfWeek))).TotalDays / 7))
-            Case "h" : Return CLng(Math.Floor(b.Subtract(b.TimeOfDay).AddHours(b.Hour).Subtract(a.Subtract(a.TimeOfDay).AddHours(a.Hour)).TotalHours))
-            Case "n" : Return CLng(Math.Floor((b.AddSeconds(-b.Second).AddMilliseconds(-b.Millisecond) - a.AddSeconds(-a.Second).AddMilliseconds(-a.Millisecond)).TotalMinutes))
-            Case "s" : Return CLng(Math.Floor((b.AddMilliseconds(-b.Millisecond) - a.AddMilliseconds(-a.Millisecond)).TotalSeconds))
-            Case "ms" : Return CLng((b - a).TotalMilliseconds)
-        End Select
-        Return CLng((b.Date - a.Date).TotalDays)
-    End Function
-
-    Function DatePart(p As String, v As Object) As Object
-        Dim d As DateTime
-        If Not ToDate(v, d) Then Return Nothing
-        Select Case Part(p)
-            Case "y" : Return CLng(d.Year)
-            Case "q" : Return CLng((d.Month + 2) \ 3)
-            Case "m" : Return CLng(d.Month)
-            Case "w" : Return CLng(CultureInfo.InvariantCulture.Calendar.GetWeekOfYear(d, CalendarWeekRule.FirstDay, DayOfWeek.Sunday))
-            Case "h" : Return CLng(d.Hour)
-            Case "n" : Return CLng(d.Minute)
-            Case "s" : Return CLng(d.Second)
-            Case "ms" : Return CLng(d.Millisecond)
-            Case "dw" : Return CLng(d.DayOfWeek) + 1
-        End Select
-        Return CLng(d.Day)
-    End Function
-
     ''' <summary>CAST / CONVERT to a T-SQL type, giving the SQLite value that type is stored as.</summary>
-    Public Function Conv(v As Object, tyText As String, Optional style As Object = Nothing) As Object
+    Public Function Conv(v As Object, tyText As String) As Object
         If IsNull(v) Then Return DBNull.Value
         Dim raw = tyText.ToLowerInvariant().Replace(" ", ""), nt = NormType(raw)
         Select Case True
@@ -496,20 +362,7 @@ Public Module Db
                 Return If(raw = "date", d.Date, d).ToString(DateFmt, Inv)
             Case nt = "varbinary" : Return ToBytes(v)
             Case nt = "nvarchar"
-                Dim s = ToStr(v), d As DateTime
-                If Not IsNull(style) AndAlso TypeOf v Is String AndAlso ToDate(v, d) Then
-                    Dim fmt = "yyyy-MM-dd HH:mm:ss.fff"
-                    Select Case CInt(ToDec(style))
-                        Case 104 : fmt = "dd.MM.yyyy"
-                        Case 103 : fmt = "dd/MM/yyyy"
-                        Case 102 : fmt = "yyyy.MM.dd"
-                        Case 112 : fmt = "yyyyMMdd"
-                        Case 23 : fmt = "yyyy-MM-dd"
-                        Case 108 : fmt = "HH:mm:ss"
-                        Case 20, 120 : fmt = "yyyy-MM-dd HH:mm:ss"
-                    End Select
-                    s = d.ToString(fmt, Inv)
-                End If
+                Dim s = If(TypeOf v Is String, CStr(v), ToStr(v))
                 Dim m = Regex.Match(raw, "\((\d+)\)")
                 If m.Success AndAlso s.Length > CInt(m.Groups(1).Value) Then s = s.Substring(0, CInt(m.Groups(1).Value))
                 Return s

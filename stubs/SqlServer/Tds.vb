@@ -184,12 +184,6 @@ Public Class Tds
         Dim t = d(p), n As Integer
         p += 1
         Select Case t
-            Case &H30, &H32, &H34, &H38, &H7F, &H3D, &H3A, &H3B, &H3E, &H3C, &H7A
-                n = {1, 1, 2, 4, 8, 8, 4, 4, 8, 8, 4}(Array.IndexOf({&H30, &H32, &H34, &H38, &H7F, &H3D, &H3A, &H3B, &H3E, &H3C, &H7A}, CInt(t)))
-                t = {&H26, &H68, &H26, &H26, &H26, &H6F, &H6F, &H6D, &H6D, &H6E, &H6E}(Array.IndexOf({&H30, &H32, &H34, &H38, &H7F, &H3D, &H3A, &H3B, &H3E, &H3C, &H7A}, CInt(t)))
-                ty = TypeName(t, n)
-                p += n
-                Return Fixed(t, d, p - n, n)
             Case &H26, &H68, &H6D, &H6E, &H6F, &H24
                 ty = TypeName(t, d(p))
                 n = d(p + 1) : p += 2 + n
@@ -201,17 +195,6 @@ Public Class Tds
                 Dim mag = New BigInteger(d.Skip(p - n + 1).Take(n - 1).Concat({CByte(0)}).ToArray())
                 Dim v = CDec(mag) / CDec(Math.Pow(10, sc))
                 Return CDbl(If(d(p - n) = 0, -v, v))
-            Case &H28, &H29, &H2A, &H2B
-                ty = "datetime"
-                Dim sc = If(t = &H28, 0, d(p))
-                If t <> &H28 Then p += 1
-                n = d(p) : p += 1 + n
-                If n = 0 Then Return DBNull.Value
-                Dim b = d.Skip(p - n).Take(n).Concat({CByte(0), CByte(0), CByte(0), CByte(0), CByte(0)}).ToArray(), dt = New DateTime(1, 1, 1)
-                Dim tl = If(t = &H28, 0, n - 3 - If(t = &H2B, 2, 0))
-                If tl > 0 Then dt = dt.AddTicks(BitConverter.ToInt64(b.Take(tl).Concat(New Byte(7) {}).Take(8).ToArray(), 0) * CLng(Math.Pow(10, 7 - sc)))
-                If t <> &H29 Then dt = dt.AddDays(b(tl) + b(tl + 1) * 256 + b(tl + 2) * 65536)
-                Return dt.ToString(DateFmt, CultureInfo.InvariantCulture)
             Case &HE7, &HEF, &HA7, &HAF, &HA5, &HAD, &H63, &H23, &H22
                 Dim bin = t = &HA5 OrElse t = &HAD OrElse t = &H22, isLong = t = &H63 OrElse t = &H23 OrElse t = &H22
                 Dim max = If(isLong, 0, CInt(BitConverter.ToUInt16(d, p)))
@@ -326,6 +309,13 @@ Public Class Tds
 
     Sub Fail(ex As Exception, token As Integer)
         Dim msg = ex.Message, num = If(TypeOf ex Is SqlError, CType(ex, SqlError).Number, 50000), srv = "SQLSTANDIN"
+        Dim m = Regex.Match(msg, "^SQLite Error \d+: '(.*)'\.?$", RegexOptions.Singleline)
+        If m.Success Then msg = m.Groups(1).Value
+        m = Regex.Match(msg, "^no such (table|column): (.*)$")
+        If m.Success Then
+            num = If(m.Groups(1).Value = "table", 208, 207)
+            msg = "Invalid " & If(num = 208, "object", "column") & " name '" & m.Groups(2).Value & "'."
+        End If
         If msg.Length > 4000 Then msg = msg.Substring(0, 4000)
         W8(&HAA) : W16(12 + 2 * (msg.Length + srv.Length) + If(v72, 4, 2))
         W32(num) : W8(1) : W8(16) : W16(msg.Length) : o.Write(Encoding.Unicode.GetBytes(msg)) : BVar(srv) : BVar("")

@@ -27,6 +27,12 @@ Public Class Tok
             Return T.ToUpperInvariant()
         End Get
     End Property
+    ''' <summary>+1 for "(" and CASE, -1 for ")" and END.</summary>
+    Public ReadOnly Property Dp As Integer
+        Get
+            Return If(IsOp("(") OrElse Kw("CASE"), 1, If(IsOp(")") OrElse Kw("END"), -1, 0))
+        End Get
+    End Property
     ''' <summary>A table, column or alias name (not a keyword).</summary>
     Public ReadOnly Property IsName As Boolean
         Get
@@ -38,7 +44,7 @@ End Class
 ''' <summary>One expression of a select list.</summary>
 Public Class Item
     Public A, B As Integer
-    Public Name, Var, Type As String
+    Public Name, Type As String
     Public Star As Boolean
 End Class
 
@@ -53,9 +59,6 @@ Public Module Sql
         "READPAST", "READCOMMITTED", "REPEATABLEREAD", "SERIALIZABLE", "NOWAIT", "INDEX", "FORCESEEK"}
     ''' <summary>Declared type of each column name (normalised), over all tables.</summary>
     Public ReadOnly Cols As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
-    ''' <summary>Columns of each table, and the identity column of the tables that have one.</summary>
-    Public ReadOnly TableCols As New Dictionary(Of String, List(Of String))(StringComparer.OrdinalIgnoreCase)
-    Public ReadOnly Identity As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
 
     Public Function Tokenize(s As String) As List(Of Tok)
         Dim r As New List(Of Tok), i = 0, n = s.Length
@@ -137,11 +140,8 @@ Public Module Sql
     Public Function Close(ts As List(Of Tok), i As Integer) As Integer
         Dim d = 0
         For j = i To ts.Count - 1
-            If ts(j).IsOp("(") OrElse ts(j).Kw("CASE") Then d += 1
-            If ts(j).IsOp(")") OrElse ts(j).Kw("END") Then
-                d -= 1
-                If d = 0 Then Return j
-            End If
+            d += ts(j).Dp
+            If d = 0 Then Return j
         Next
         Return ts.Count - 1
     End Function
@@ -149,11 +149,8 @@ Public Module Sql
     Function Open(ts As List(Of Tok), j As Integer) As Integer
         Dim d = 0
         For i = j To 0 Step -1
-            If ts(i).IsOp(")") OrElse ts(i).Kw("END") Then d += 1
-            If ts(i).IsOp("(") OrElse ts(i).Kw("CASE") Then
-                d -= 1
-                If d = 0 Then Return i
-            End If
+            d -= ts(i).Dp
+            If d = 0 Then Return i
         Next
         Return 0
     End Function
@@ -163,8 +160,7 @@ Public Module Sql
         Dim r As New List(Of Integer()), s = a, d = 0
         For j = a To b
             Dim t = ts(j)
-            If t.IsOp("(") OrElse t.Kw("CASE") Then d += 1
-            If t.IsOp(")") OrElse t.Kw("END") Then d -= 1
+            d += t.Dp
             If d = 0 AndAlso t.IsOp(",") Then r.Add({s, j - 1}) : s = j + 1
         Next
         If s <= b Then r.Add({s, b})
@@ -305,8 +301,7 @@ Public Module Sql
         Dim d = 0, s = a, ops As New List(Of String), tys As New List(Of String)
         For j = a To b
             Dim t = ts(j)
-            If t.IsOp("(") OrElse t.Kw("CASE") Then d += 1
-            If t.IsOp(")") OrElse t.Kw("END") Then d -= 1
+            d += t.Dp
             If d = 0 AndAlso j > s AndAlso t.K = TK.Op AndAlso {"+", "-", "*", "/", "%", "||"}.Contains(t.T) AndAlso IsEnd(ts(j - 1)) Then
                 tys.Add(Ty(ts, s, j - 1, pt)) : ops.Add(t.T) : s = j + 1
             End If
@@ -325,7 +320,7 @@ Public Module Sql
             Case TK.Str : Return "nvarchar"
             Case TK.Num : Return If(f.T.Contains("."c) OrElse f.T.ToUpperInvariant().Contains("E"c), "decimal", "int")
             Case TK.Blob : Return "varbinary"
-            Case TK.Par : Return If(f.T = "@@IDENTITY", "decimal(38,0)", If(f.T.StartsWith("@@"), "int", PType(pt, f.T)))
+            Case TK.Par : Return If(f.T = "@@IDENTITY", "decimal(38,0)", PType(pt, f.T))
             Case TK.Raw : Return ""
         End Select
         If (f.IsOp("-") OrElse f.IsOp("+")) Then Return Ty(ts, a + 1, b, pt)
@@ -339,8 +334,7 @@ Public Module Sql
                     st = -1
                 End If
                 If dd = 0 AndAlso t.Kw("THEN", "ELSE") Then st = j + 1
-                If t.IsOp("(") OrElse t.Kw("CASE") Then dd += 1
-                If t.IsOp(")") OrElse t.Kw("END") Then dd -= 1
+                dd += t.Dp
             Next
             Return ""
         End If
@@ -350,22 +344,20 @@ Public Module Sql
                 Case "CAST"
                     Dim d2 = 0
                     For j = a + 2 To c - 1
-                        If ts(j).IsOp("(") OrElse ts(j).Kw("CASE") Then d2 += 1
-                        If ts(j).IsOp(")") OrElse ts(j).Kw("END") Then d2 -= 1
+                        d2 += ts(j).Dp
                         If d2 = 0 AndAlso ts(j).Kw("AS") Then Return NormType(String.Concat(ts.GetRange(j + 1, c - j - 1).Select(Function(x) x.T)))
                     Next
                 Case "CONVERT"
                     If args.Count > 0 Then Return NormType(String.Concat(ts.GetRange(args(0)(0), args(0)(1) - args(0)(0) + 1).Select(Function(x) x.T)))
-                Case "ISNULL", "IFNULL", "COALESCE", "NULLIF", "MAX", "MIN", "SUM", "AVG", "ABS", "ROUND", "FLOOR", "CEILING"
+                Case "ISNULL", "IFNULL", "COALESCE", "NULLIF", "MAX", "MIN", "SUM", "AVG", "ABS", "ROUND"
                     For Each p In args
                         Dim x = Ty(ts, p(0), p(1), pt)
                         If x <> "" Then Return x
                     Next
-                Case "COUNT", "LEN", "CHARINDEX", "DATEDIFF", "DATEPART", "YEAR", "MONTH", "DAY", "DATALENGTH" : Return "int"
-                Case "SCOPE_IDENTITY", "IDENT_CURRENT" : Return "decimal(38,0)"
-                Case "GETDATE", "DATEADD", "SYSDATETIME", "GETUTCDATE" : Return "datetime"
-                Case "SUBSTRING", "LEFT", "RIGHT", "LTRIM", "RTRIM", "UPPER", "LOWER", "REPLACE", "STR", "CONCAT", "TRIM", "REPLICATE", "DATENAME"
-                    Return "nvarchar"
+                Case "COUNT", "LEN" : Return "int"
+                Case "SCOPE_IDENTITY" : Return "decimal(38,0)"
+                Case "GETDATE" : Return "datetime"
+                Case "SUBSTRING", "LTRIM", "RTRIM", "UPPER", "LOWER", "REPLACE" : Return "nvarchar"
             End Select
             Return ""
         End If
@@ -391,11 +383,8 @@ Public Module Sql
         Dim e = i, d = 0
         While e < ts.Count
             Dim t = ts(e)
-            If t.IsOp("(") OrElse t.Kw("CASE") Then d += 1
-            If t.IsOp(")") OrElse t.Kw("END") Then
-                If d = 0 Then Exit While
-                d -= 1
-            End If
+            If d + t.Dp < 0 Then Exit While
+            d += t.Dp
             If d = 0 AndAlso (t.Kw("FROM", "WHERE", "GROUP", "ORDER", "UNION", "HAVING", "INTO", "EXCEPT", "INTERSECT", "LIMIT") OrElse t.IsOp(";")) Then Exit While
             e += 1
         End While
@@ -404,8 +393,8 @@ Public Module Sql
             r.Add(it)
             If ts(it.B).IsOp("*") Then it.Star = True : Continue For
             Dim f = ts(it.A)
-            If it.B > it.A + 1 AndAlso ts(it.A + 1).IsOp("=") AndAlso (f.K = TK.Par OrElse f.IsName OrElse f.K = TK.Str) Then
-                If f.K = TK.Par Then it.Var = f.T Else it.Name = f.T
+            If it.B > it.A + 1 AndAlso ts(it.A + 1).IsOp("=") AndAlso (f.IsName OrElse f.K = TK.Str) Then
+                it.Name = f.T
                 it.A += 2
             ElseIf it.B > it.A AndAlso (ts(it.B).IsName OrElse ts(it.B).K = TK.Str) Then
                 Dim pv = ts(it.B - 1)
@@ -443,11 +432,13 @@ Public Module Sql
 
     ''' <summary>SELECT TOP n ... becomes SELECT ... LIMIT n, also in sub-queries.</summary>
     Public Sub FixTop(ts As List(Of Tok))
-        For i = 0 To ts.Count - 1
-            If Not ts(i).Kw("SELECT") Then Continue For
+        Dim i = -1
+        While i + 1 < ts.Count
+            i += 1
+            If Not ts(i).Kw("SELECT") Then Continue While
             Dim k = i + 1
             If k < ts.Count AndAlso ts(k).Kw("DISTINCT", "ALL") Then k += 1
-            If k + 1 >= ts.Count OrElse Not ts(k).Kw("TOP") Then Continue For
+            If k + 1 >= ts.Count OrElse Not ts(k).Kw("TOP") Then Continue While
             Dim e = k + 1
             If ts(e).IsOp("(") Then e = Close(ts, e)
             Dim lim = ts.GetRange(k + 1, e - k), e2 = e + 1
@@ -465,33 +456,24 @@ Public Module Sql
                 j += 1
             End While
             ts.Insert(j, New Tok(TK.Id, "LIMIT")) : ts.InsertRange(j + 1, lim)
-        Next
+        End While
     End Sub
 
     ''' <summary>T-SQL functions and variables that SQLite names otherwise.</summary>
     Public Sub FixFuncs(ts As List(Of Tok))
-        For i = 0 To ts.Count - 1
+        Dim i = -1
+        While i + 1 < ts.Count
+            i += 1
             Dim t = ts(i)
-            If t.K = TK.Par AndAlso t.T.StartsWith("@@") Then
-                Select Case t.T
-                    Case "@@IDENTITY" : ts(i) = New Tok(TK.Raw, "SCOPE_IDENTITY()")
-                    Case "@@ROWCOUNT" : ts(i) = New Tok(TK.Raw, "ROWCOUNT_()")
-                    Case "@@TRANCOUNT" : ts(i) = New Tok(TK.Raw, "TRANCOUNT_()")
-                End Select
-            End If
-            If t.Kw("CURRENT_TIMESTAMP") Then ts(i) = New Tok(TK.Raw, "GETDATE()")
-            If t.K <> TK.Id OrElse Not Nx(ts, i + 1, "(") Then Continue For
+            If t.K = TK.Par AndAlso t.T = "@@IDENTITY" Then ts(i) = New Tok(TK.Raw, "SCOPE_IDENTITY()")
+            If t.K <> TK.Id OrElse Not Nx(ts, i + 1, "(") Then Continue While
             Dim c = Close(ts, i + 1)
             Select Case t.U
                 Case "ISNULL" : t.T = "IFNULL"
-                Case "LEFT", "RIGHT" : t.T = "T" & t.U
-                Case "DATEADD", "DATEDIFF", "DATEPART", "DATENAME"
-                    If ts(i + 2).K = TK.Id Then ts(i + 2) = New Tok(TK.Str, ts(i + 2).T)
                 Case "CAST"
                     Dim d = 0
                     For j = i + 2 To c - 1
-                        If ts(j).IsOp("(") OrElse ts(j).Kw("CASE") Then d += 1
-                        If ts(j).IsOp(")") OrElse ts(j).Kw("END") Then d -= 1
+                        d += ts(j).Dp
                         If d = 0 AndAlso ts(j).Kw("AS") Then
                             Dim tyText = String.Concat(ts.GetRange(j + 1, c - j - 1).Select(Function(x) x.T))
                             ts.RemoveRange(j, c - j)
@@ -506,37 +488,16 @@ Public Module Sql
                         Dim tyText = String.Concat(ts.GetRange(p(0)(0), p(0)(1) - p(0)(0) + 1).Select(Function(x) x.T))
                         Dim nw = ts.GetRange(p(1)(0), p(1)(1) - p(1)(0) + 1)
                         nw.Add(New Tok(TK.Op, ",")) : nw.Add(New Tok(TK.Str, tyText))
-                        If p.Count > 2 Then nw.Add(New Tok(TK.Op, ",")) : nw.AddRange(ts.GetRange(p(2)(0), p(2)(1) - p(2)(0) + 1))
                         ts.RemoveRange(i + 2, c - i - 2) : ts.InsertRange(i + 2, nw)
                         t.T = "TCAST"
                     End If
             End Select
-        Next
+        End While
     End Sub
 
-    ''' <summary>INSERT [INTO] T [OUTPUT INSERTED.x] VALUES: INTO, RETURNING, and the identity left out.</summary>
+    ''' <summary>INSERT T ... becomes INSERT INTO T ...</summary>
     Public Sub FixInsert(ts As List(Of Tok))
         If Not ts(1).Kw("INTO") Then ts.Insert(1, New Tok(TK.Id, "INTO"))
-        Dim o = ts.FindIndex(Function(x) x.Kw("OUTPUT"))
-        If o > 0 Then
-            Dim e = o + 1
-            While e < ts.Count AndAlso Not ts(e).Kw("VALUES", "SELECT", "DEFAULT") : e += 1 : End While
-            Dim ret As New List(Of Tok) From {New Tok(TK.Id, "RETURNING")}
-            For j = o + 1 To e - 1
-                If Not (ts(j).Kw("INSERTED") AndAlso Nx(ts, j + 1, ".")) AndAlso Not (ts(j).IsOp(".") AndAlso ts(j - 1).Kw("INSERTED")) Then ret.Add(ts(j))
-            Next
-            ts.RemoveRange(o, e - o) : ts.AddRange(ret)
-        End If
-        Dim idc As String = Nothing
-        If ts.Count > 3 AndAlso Not ts(3).IsOp("(") AndAlso Identity.TryGetValue(ts(2).T, idc) Then
-            Dim cs As New List(Of Tok) From {New Tok(TK.Op, "(")}
-            For Each c In TableCols(ts(2).T).Where(Function(x) Not x.Equals(idc, StringComparison.OrdinalIgnoreCase))
-                If cs.Count > 1 Then cs.Add(New Tok(TK.Op, ","))
-                cs.Add(New Tok(TK.QId, c))
-            Next
-            cs.Add(New Tok(TK.Op, ")"))
-            ts.InsertRange(3, cs)
-        End If
     End Sub
 
     ''' <summary>One column of CREATE TABLE or ALTER TABLE ADD, for SQLite; isDate tells a datetime column.</summary>

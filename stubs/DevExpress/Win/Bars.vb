@@ -4,7 +4,6 @@ Imports System.ComponentModel
 
 Namespace DevExpress.XtraBars
     Public Enum BarDockStyle
-        None
         Left
         Top
         Right
@@ -13,33 +12,23 @@ Namespace DevExpress.XtraBars
     End Enum
 
     Public Enum BarCanDockStyle
-        None = 0
-        Floating = 1
-        Left = 2
-        Top = 4
-        Right = 8
-        Bottom = 16
-        Standalone = 32
-        All = 63
+        All
+        Bottom
     End Enum
 
     Public Enum BarItemVisibility
         Always
         Never
-        OnlyInCustomizing
-        OnlyInRuntime
     End Enum
 
     Public Enum BarItemPaintStyle
         Standard
-        Caption
         CaptionInMenu
         CaptionGlyph
     End Enum
 
     Public Enum BarLinkUserDefines
-        None = 0
-        PaintStyle = 1
+        PaintStyle
     End Enum
 
     Public Class BarShortcut
@@ -57,10 +46,8 @@ Namespace DevExpress.XtraBars
     Public Class ItemClickEventArgs
         Inherits EventArgs
         Public ReadOnly Property Item As BarItem
-        Public ReadOnly Property Link As LinkPersistInfo
-        Public Sub New(item As BarItem, link As LinkPersistInfo)
+        Public Sub New(item As BarItem)
             Me.Item = item
-            Me.Link = link
         End Sub
     End Class
 
@@ -118,13 +105,13 @@ Namespace DevExpress.XtraBars
 
         Friend ReadOnly Property IsVisible As Boolean
             Get
-                Return _visibility <> BarItemVisibility.Never AndAlso _visibility <> BarItemVisibility.OnlyInCustomizing
+                Return _visibility <> BarItemVisibility.Never
             End Get
         End Property
 
         ''' <summary>Clicks the item from code, as a user's click does (only when enabled).</summary>
         Public Sub PerformClick()
-            If _enabled Then RaiseEvent ItemClick(If(CObj(Manager), Me), New ItemClickEventArgs(Me, Nothing))
+            If _enabled Then RaiseEvent ItemClick(If(CObj(Manager), Me), New ItemClickEventArgs(Me))
         End Sub
 
         ''' <summary>Makes the tool strip item that shows this item in a bar or a menu.</summary>

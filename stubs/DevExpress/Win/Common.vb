@@ -1,5 +1,4 @@
 ' Stand-in for DevExpress WinForms controls: shared enums, appearance and format objects, skin colours.
-Imports System.ComponentModel
 
 Namespace DevExpress.Utils
     Public Enum DefaultBoolean
@@ -10,7 +9,6 @@ Namespace DevExpress.Utils
 
     Public Enum HorzAlignment
         [Default]
-        Near
         Center
         Far
     End Enum
@@ -19,24 +17,19 @@ Namespace DevExpress.Utils
         None
         Numeric
         DateTime
-        Custom
     End Enum
 
     Public Enum ToolTipAnchor
         [Default]
-        [Object]
-        Cursor
     End Enum
 
     Public Enum GroupStyle
         [Default]
         Light
-        Title
     End Enum
 
     Public Enum GroupElementLocation
         [Default]
-        BeforeText
         AfterText
     End Enum
 
@@ -109,12 +102,7 @@ End Namespace
 Namespace DevExpress.Data
     Public Enum SummaryItemType
         Sum
-        Min
-        Max
         Count
-        Average
-        Custom
-        None
     End Enum
 
     Public Enum ColumnSortOrder
@@ -125,12 +113,6 @@ Namespace DevExpress.Data
 
     Public Class SelectionChangedEventArgs
         Inherits EventArgs
-        Public ReadOnly Property Action As CollectionChangeAction
-        Public ReadOnly Property ControllerRow As Integer
-        Public Sub New(action As CollectionChangeAction, controllerRow As Integer)
-            Me.Action = action
-            Me.ControllerRow = controllerRow
-        End Sub
     End Class
 
     Public Delegate Sub SelectionChangedEventHandler(sender As Object, e As SelectionChangedEventArgs)
@@ -148,7 +130,6 @@ Namespace DevExpress.LookAndFeel
         Public NotInheritable Class FillColors
             Public Shared ReadOnly Property Success As Color = Color.FromArgb(198, 239, 206)
             Public Shared ReadOnly Property Danger As Color = Color.FromArgb(255, 199, 206)
-            Public Shared ReadOnly Property Warning As Color = Color.FromArgb(255, 235, 156)
         End Class
         Public NotInheritable Class IconColors
             Public Shared ReadOnly Property Yellow As Color = Color.FromArgb(255, 235, 156)

@@ -125,6 +125,7 @@ Namespace DevExpress.XtraEditors
         Protected Sub New(props As RepositoryItem)
             PropertiesItem = props
             props.Changed = AddressOf ApplyProperties
+            SetStyle(ControlStyles.Selectable, False)
             Size = New Size(100, 20)
         End Sub
 
@@ -153,10 +154,10 @@ Namespace DevExpress.XtraEditors
         Protected Overridable Sub ApplyProperties()
         End Sub
 
-        Protected Overrides Sub OnGotFocus(e As EventArgs)
-            MyBase.OnGotFocus(e)
-            If Controls.Count > 0 Then Controls(Controls.Count - 1).Focus()
-        End Sub
+        ''' <summary>Focuses the inner control (the editor itself takes no focus, so Tab passes through it).</summary>
+        Public Shadows Function Focus() As Boolean
+            Return Controls.Count > 0 AndAlso Controls(0).Focus()
+        End Function
 
         Protected Overrides Sub OnHandleCreated(e As EventArgs)
             MyBase.OnHandleCreated(e)

@@ -107,18 +107,13 @@ Namespace DevExpress.XtraGrid
         End Sub
     End Class
 
+    ''' <summary>A column footer summary; accepted, not shown.</summary>
     Public Class GridSummaryItem
-        Public Property SummaryType As Data.SummaryItemType
-        Public Property FieldName As String = ""
-        Public Property DisplayFormat As String = ""
     End Class
 
     Public Class GridColumnSummaryItem
         Inherits GridSummaryItem
         Public Sub New(summaryType As Data.SummaryItemType, fieldName As String, displayFormat As String)
-            Me.SummaryType = summaryType
-            Me.FieldName = fieldName
-            Me.DisplayFormat = displayFormat
         End Sub
     End Class
 
@@ -349,13 +344,11 @@ Namespace DevExpress.XtraGrid.Views.Base
         Inherits EventArgs
         Public ReadOnly Property Column As GridColumn
         Public ReadOnly Property Value As Object
-        Public ReadOnly Property ListSourceRowIndex As Integer
         Public Property DisplayText As String
-        Public Sub New(column As GridColumn, value As Object, displayText As String, rowIndex As Integer)
+        Public Sub New(column As GridColumn, value As Object, displayText As String)
             Me.Column = column
             Me.Value = value
             Me.DisplayText = displayText
-            ListSourceRowIndex = rowIndex
         End Sub
     End Class
 
@@ -364,10 +357,8 @@ Namespace DevExpress.XtraGrid.Views.Base
     Public Class FocusedRowObjectChangedEventArgs
         Inherits EventArgs
         Public ReadOnly Property RowHandle As Integer
-        Public ReadOnly Property Row As Object
-        Public Sub New(rowHandle As Integer, row As Object)
+        Public Sub New(rowHandle As Integer)
             Me.RowHandle = rowHandle
-            Me.Row = row
         End Sub
     End Class
 
@@ -378,12 +369,10 @@ End Namespace
 Namespace DevExpress.XtraGrid.Views.Grid
     Public Enum GridMultiSelectMode
         RowSelect
-        CellSelect
         CheckBoxRowSelect
     End Enum
 
     Public Enum DrawFocusRectStyle
-        None
         CellFocus
         RowFocus
         RowFullFocus
@@ -792,7 +781,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim row = GetDataRow(handle)
             If row IsNot _focusedRow OrElse always Then
                 _focusedRow = row
-                RaiseEvent FocusedRowObjectChanged(Me, New FocusedRowObjectChangedEventArgs(handle, If(handle >= 0, _data(handle), Nothing)))
+                RaiseEvent FocusedRowObjectChanged(Me, New FocusedRowObjectChangedEventArgs(handle))
             End If
         End Sub
 
@@ -858,13 +847,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 _selected.Add(GetDataRow(h))
             Next
             ShowChecks()
-            RaiseEvent SelectionChanged(Me, New Data.SelectionChangedEventArgs(CollectionChangeAction.Refresh, XtraGrid.GridControl.InvalidRowHandle))
+            RaiseEvent SelectionChanged(Me, New Data.SelectionChangedEventArgs())
         End Sub
 
         Public Sub ClearSelection()
             _selected.Clear()
             ShowChecks()
-            RaiseEvent SelectionChanged(Me, New Data.SelectionChangedEventArgs(CollectionChangeAction.Refresh, XtraGrid.GridControl.InvalidRowHandle))
+            RaiseEvent SelectionChanged(Me, New Data.SelectionChangedEventArgs())
         End Sub
 
         Private Sub ChangeSelection(rowHandle As Integer, add As Boolean)
@@ -872,7 +861,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If r Is Nothing OrElse _selected.Contains(r) = add Then Return
             If add Then _selected.Add(r) Else _selected.Remove(r)
             ShowChecks()
-            RaiseEvent SelectionChanged(Me, New Data.SelectionChangedEventArgs(If(add, CollectionChangeAction.Add, CollectionChangeAction.Remove), rowHandle))
+            RaiseEvent SelectionChanged(Me, New Data.SelectionChangedEventArgs())
         End Sub
 
         ''' <summary>Ticks the check column's cells of the selected rows.</summary>
@@ -914,7 +903,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim value = GetRowCellValue(e.RowIndex, c.FieldName)
             Dim text = c.GetDisplayText(value)
             If CustomColumnDisplayTextEvent IsNot Nothing Then
-                Dim a As New CustomColumnDisplayTextEventArgs(c, value, text, e.RowIndex)
+                Dim a As New CustomColumnDisplayTextEventArgs(c, value, text)
                 RaiseEvent CustomColumnDisplayText(Me, a)
                 text = a.DisplayText
             End If

@@ -15,7 +15,6 @@ Namespace DevExpress.XtraEditors.Controls
     Public Enum BorderStyles
         [Default]
         NoBorder
-        Simple
     End Enum
 
     Public Enum TextEditStyles
@@ -27,20 +26,16 @@ Namespace DevExpress.XtraEditors.Controls
     Public Enum StyleIndeterminate
         Grayed
         Unchecked
-        Inactive
     End Enum
 
     Public Enum PictureSizeMode
         Clip
         Stretch
-        Zoom
         Squeeze
     End Enum
 
     Public Enum CameraMenuItemVisibility
         Auto
-        Always
-        Never
     End Enum
 
     Public Class EditorButtonImageOptions
@@ -206,8 +201,6 @@ Namespace DevExpress.XtraEditors.Mask
         None
         DateTime
         Numeric
-        RegEx
-        Simple
     End Enum
 
     Public Class MaskProperties

@@ -41,7 +41,7 @@ Namespace ObredexCommon.Obredex.Views
             View.IndicatorWidth = indicator
             If satirSecim Then
                 View.OptionsSelection.EnableAppearanceFocusedCell = False
-                View.FocusRectStyle = DrawFocusRectStyle.RowFocus
+                View.FocusRectStyle = DrawFocusRectStyle.RowFullFocus
             End If
         End Sub
 
