@@ -42,12 +42,21 @@ Public Class FrmEtiket
 
     Private Sub BarButtonItem1_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem1.ItemClick
         Try
+            Dim Etiketler As New DataTable
+            Etiketler.Columns.Add("STKKOD")
+            Etiketler.Columns.Add("STKCINSI")
             For i As Integer = 0 To View.DataRowCount - 1
                 ' A null STKKOD cell throws on ToString, and the Catch ends the whole loop without
                 ' notice.
                 Dim Kod = View.GetRowCellValue(i, "STKKOD").ToString
-
+                If View.IsRowSelected(i) Then Etiketler.Rows.Add(Kod, View.GetRowCellValue(i, "STKCINSI"))
             Next
+            ' One label per checked stock card; nothing is printed when none is checked.
+            If Etiketler.Rows.Count > 0 Then
+                Dim Rapor As New RprEtiket
+                Rapor.DataSource = Etiketler
+                DevExpress.XtraReports.UI.XtraReportPreviewExtensions.ShowPreview(Rapor)
+            End If
 
         Catch ex As Exception
 

@@ -45,10 +45,7 @@ Public Module Db
         Conn.CreateCollation("TRCI", Function(a As String, b As String) TrCmp.Compare(Fold(a), Fold(b), CompareOptions.None))
         Conn.CreateFunction("like", Function(p As Object, v As Object) LikeFn(p, v))
         Conn.CreateFunction("TCAST", Function(a As Object()) Conv(a(0), ToStr(a(1))))
-        Conn.CreateFunction("TDT", Function(v As Object) As Object
-                                       Dim d As DateTime
-                                       Return If(ToDate(v, d), d.ToString(DateFmt, Inv), v)
-                                   End Function)
+        Conn.CreateFunction("TDT", Function(v As Object) Conv(v, "datetime", True))
         Conn.CreateFunction("GETDATE", Function() DateTime.Now.ToString(DateFmt, Inv))
         Conn.CreateFunction("LEN", Function(v As Object) If(IsNull(v), Nothing, CObj(CLng(ToStr(v).TrimEnd(" "c).Length))))
         Conn.CreateFunction("SCOPE_IDENTITY", Function() Cur.LastId)
@@ -126,7 +123,7 @@ Public Module Db
             Case "COMMIT" : res.Add(Tran(s, 7))
             Case "ROLLBACK" : res.Add(Tran(s, 8))
             Case "PRINT", "USE"
-            Case "CREATE", "ALTER", "DROP", "TRUNCATE" : Ddl(st)
+            Case "CREATE", "ALTER", "DROP" : Ddl(st)
             Case "SELECT", "INSERT", "UPDATE", "DELETE", "WITH"
                 Dim r = Run(s, st)
                 If r IsNot Nothing Then res.Add(r)
@@ -147,7 +144,7 @@ Public Module Db
         FixOps(st, s.VarTypes)
         If st(0).Kw("SELECT") Then its = Items(st, 0, s.VarTypes)
         FixTop(st)
-        If st(0).Kw("INSERT") Then FixInsert(st)
+        If st(0).Kw("INSERT") AndAlso Not st(1).Kw("INTO") Then st.Insert(1, New Tok(TK.Id, "INTO"))
         FixFuncs(st)
         Dim r As New Result With {.Cmd = Array.IndexOf({"SELECT", "", "INSERT", "DELETE", "UPDATE"}, st(0).U) + &HC1}
         If r.Cmd = &HC0 Then r.Cmd = 0
@@ -213,6 +210,7 @@ Public Module Db
                 t = "int"
             End If
         End If
+        If t.EndsWith("int") AndAlso vals.Any(Function(v) TypeOf v Is Double AndAlso CDbl(v) <> Math.Floor(CDbl(v))) Then t = "decimal"
         If t = "int" AndAlso vals.Any(Function(v) Math.Abs(ToDec(v)) > Integer.MaxValue) Then t = "bigint"
         If t = "decimal" Then
             Dim sc = 0
@@ -254,8 +252,6 @@ Public Module Db
             Dim trig As New List(Of String)
             Exec0(CreateTable(st, trig))
             For Each t In trig : Exec0(t) : Next
-        ElseIf st(0).Kw("TRUNCATE") Then
-            Exec0("DELETE FROM " & Emit({st(2)}))
         Else
             st.RemoveAll(Function(x) x.Kw("CLUSTERED", "NONCLUSTERED"))
             If st.Any(Function(x) x.Kw("INDEX")) Then
@@ -299,7 +295,6 @@ Public Module Db
         If TypeOf v Is String Then Return CStr(v)
         If TypeOf v Is Byte() Then Return Encoding.UTF8.GetString(CType(v, Byte()))
         If TypeOf v Is Double Then Return CDbl(v).ToString(Inv)
-        If TypeOf v Is DateTime Then Return CDate(v).ToString(DateFmt, Inv)
         Return Convert.ToString(v, Inv)
     End Function
 
@@ -310,10 +305,8 @@ Public Module Db
             Dim d = CDbl(v)
             Return If(Double.IsNaN(d) OrElse Math.Abs(d) > 7.9E+28, 0D, CDec(d))
         End If
-        If TypeOf v Is Boolean Then Return If(CBool(v), 1D, 0D)
         Dim s = ToStr(v).Trim(), r As Decimal
         If Decimal.TryParse(s, NumberStyles.Float, Inv, r) Then Return r
-        If Decimal.TryParse(s, NumberStyles.Float, CultureInfo.GetCultureInfo("tr-TR"), r) Then Return r
         Return If(s.Equals("true", StringComparison.OrdinalIgnoreCase), 1D, 0D)
     End Function
 
@@ -328,8 +321,7 @@ Public Module Db
     End Function
 
     ReadOnly DateFormats As String() = {DateFmt, "yyyy-MM-dd HH:mm:ss", "yyyy-MM-dd HH:mm", "yyyy-MM-dd", "yyyyMMdd", "yyyyMMdd HH:mm:ss",
-        "yyyyMMdd HH:mm", "yyyy-MM-ddTHH:mm:ss", "yyyy-MM-ddTHH:mm:ss.FFFFFFF", "yyyy-MM-dd HH:mm:ss.FFFFFFF", "dd.MM.yyyy", "dd.MM.yyyy HH:mm:ss",
-        "dd.MM.yyyy HH:mm", "yyyy/MM/dd", "yyyy.MM.dd"}
+        "yyyy-MM-ddTHH:mm:ss", "yyyy-MM-ddTHH:mm:ss.FFFFFFF", "yyyy-MM-dd HH:mm:ss.FFFFFFF", "dd.MM.yyyy", "dd.MM.yyyy HH:mm:ss"}
 
     Public Function ParseDate(s As String, ByRef d As DateTime) As Boolean
         Return DateTime.TryParseExact(s.Trim(), DateFormats, Inv, DateTimeStyles.None, d)
@@ -337,13 +329,12 @@ Public Module Db
 
     Public Function ToDate(v As Object, ByRef d As DateTime) As Boolean
         If IsNull(v) Then Return False
-        If TypeOf v Is DateTime Then d = CDate(v) : Return True
         If TypeOf v Is Long Then Return ParseDate(CLng(v).ToString(Inv), d)
         Return ParseDate(ToStr(v), d)
     End Function
 
-    ''' <summary>CAST / CONVERT to a T-SQL type, giving the SQLite value that type is stored as.</summary>
-    Public Function Conv(v As Object, tyText As String) As Object
+    ''' <summary>CAST to a T-SQL type, giving the SQLite value that type is stored as.</summary>
+    Public Function Conv(v As Object, tyText As String, Optional lenient As Boolean = False) As Object
         If IsNull(v) Then Return DBNull.Value
         Dim raw = tyText.ToLowerInvariant().Replace(" ", ""), nt = NormType(raw)
         Select Case True
@@ -358,14 +349,11 @@ Public Module Db
             Case nt = "float" : Return ToDbl(v)
             Case nt = "datetime"
                 Dim d As DateTime
-                If Not ToDate(v, d) Then Throw New SqlError("Conversion failed when converting date and/or time from character string.", 241)
+                If Not ToDate(v, d) Then If lenient Then Return v Else Throw New SqlError("Conversion failed when converting date and/or time from character string.", 241)
                 Return If(raw = "date", d.Date, d).ToString(DateFmt, Inv)
             Case nt = "varbinary" : Return ToBytes(v)
             Case nt = "nvarchar"
-                Dim s = If(TypeOf v Is String, CStr(v), ToStr(v))
-                Dim m = Regex.Match(raw, "\((\d+)\)")
-                If m.Success AndAlso s.Length > CInt(m.Groups(1).Value) Then s = s.Substring(0, CInt(m.Groups(1).Value))
-                Return s
+                Return ToStr(v)
         End Select
         Return v
     End Function

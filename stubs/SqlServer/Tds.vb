@@ -8,7 +8,7 @@ Public Class Tds
     ReadOnly s As New Session
     ReadOnly o As New MemoryStream
     Shared ids As Integer
-    Dim pkt As Integer = 4096, v72 As Boolean = True, ver As UInteger = &H74000004UI
+    Dim pkt As Integer = 4096
     ' SQL_Latin1_General_CP1_CI_AS
     Shared ReadOnly Collation As Byte() = {&H9, &H4, &HD0, &H0, &H34}
 
@@ -107,27 +107,22 @@ Public Class Tds
         Flush()
     End Sub
 
-    Function Str7(d As Byte(), off As Integer) As String
-        Return Encoding.Unicode.GetString(d, BitConverter.ToUInt16(d, off), BitConverter.ToUInt16(d, off + 2) * 2)
-    End Function
-
     Sub Env(type As Integer, nv As String, ov As String)
         W8(&HE3) : W16(3 + 2 * (nv.Length + ov.Length)) : W8(type) : BVar(nv) : BVar(ov)
     End Sub
 
     Sub Login(d As Byte())
-        Dim tv = BitConverter.ToUInt32(d, 4)
-        ver = If(tv = &H72090002UI OrElse tv = &H730A0003UI OrElse tv = &H730B0003UI OrElse tv = &H74000004UI, tv, If(tv >= &H72000000UI, &H74000004UI, &H71000001UI))
-        v72 = ver >= &H72000000UI
+        ' The client's TDS version (7.2 or later) is echoed back; its LOGIN7 field is little-endian.
+        Dim ver = d.Skip(4).Take(4).Reverse().ToArray()
         Dim ps = BitConverter.ToInt32(d, 8)
         If ps >= 512 AndAlso ps <= 32767 Then pkt = ps
-        Dim dbName = Str7(d, 68)
+        Dim dbName = Encoding.Unicode.GetString(d, BitConverter.ToUInt16(d, 68), BitConverter.ToUInt16(d, 70) * 2)
         Env(1, If(dbName = "", "master", dbName), "master")
         W8(&HE3) : W16(8) : W8(7) : W8(5) : o.Write(Collation) : W8(0)
         Env(2, "us_english", "")
         Dim prog = "Microsoft SQL Server"
         W8(&HAD) : W16(10 + prog.Length * 2) : W8(1)
-        o.Write(BitConverter.GetBytes(ver).Reverse().ToArray())
+        o.Write(ver)
         BVar(prog) : W8(15) : W8(0) : W8(7) : W8(208)
         Env(4, pkt.ToString(), "4096")
         Done(&HFD, 0, 0, 0)
@@ -135,7 +130,7 @@ Public Class Tds
     End Sub
 
     Function Headers(d As Byte()) As Integer
-        If v72 AndAlso d.Length >= 4 Then
+        If d.Length >= 4 Then
             Dim n = BitConverter.ToInt32(d, 0)
             If n >= 4 AndAlso n <= d.Length Then Return n
         End If
@@ -184,7 +179,7 @@ Public Class Tds
         Dim t = d(p), n As Integer
         p += 1
         Select Case t
-            Case &H26, &H68, &H6D, &H6E, &H6F, &H24
+            Case &H26, &H68, &H6D, &H6F
                 ty = TypeName(t, d(p))
                 n = d(p + 1) : p += 2 + n
                 Return If(n = 0, DBNull.Value, Fixed(t, d, p - n, n))
@@ -227,7 +222,6 @@ Public Class Tds
             Case &H26 : Return If(n = 8, "bigint", "int")
             Case &H68 : Return "bit"
             Case &H6D : Return "float"
-            Case &H6E : Return "decimal"
             Case &H6F : Return "datetime"
         End Select
         Return "nvarchar"
@@ -238,17 +232,11 @@ Public Class Tds
             Case &H26 : Return If(n = 1, CLng(d(p)), If(n = 2, CLng(BitConverter.ToInt16(d, p)), If(n = 4, CLng(BitConverter.ToInt32(d, p)), BitConverter.ToInt64(d, p))))
             Case &H68 : Return If(d(p) <> 0, 1L, 0L)
             Case &H6D : Return If(n = 4, CDbl(BitConverter.ToSingle(d, p)), BitConverter.ToDouble(d, p))
-            Case &H6E : Return If(n = 4, BitConverter.ToInt32(d, p), (CLng(BitConverter.ToInt32(d, p)) << 32) Or BitConverter.ToUInt32(d, p + 4)) / 10000.0
             Case &H6F
-                Dim dt As DateTime
-                If n = 4 Then
-                    dt = New DateTime(1900, 1, 1).AddDays(BitConverter.ToUInt16(d, p)).AddMinutes(BitConverter.ToUInt16(d, p + 2))
-                Else
-                    dt = New DateTime(1900, 1, 1).AddDays(BitConverter.ToInt32(d, p)).AddMilliseconds(Math.Round(BitConverter.ToUInt32(d, p + 4) * 10 / 3.0))
-                End If
+                Dim dt = New DateTime(1900, 1, 1).AddDays(BitConverter.ToInt32(d, p)).AddMilliseconds(Math.Round(BitConverter.ToUInt32(d, p + 4) * 10 / 3.0))
                 Return dt.ToString(DateFmt, CultureInfo.InvariantCulture)
         End Select
-        Return New Guid(d.Skip(p).Take(16).ToArray()).ToString()
+        Return Nothing
     End Function
 
     Sub Tm(d As Byte())
@@ -304,7 +292,7 @@ Public Class Tds
 
     Sub Done(token As Integer, status As Integer, cmd As Integer, count As Long)
         W8(token) : W16(status) : W16(cmd)
-        If v72 Then W64(count) Else W32(count)
+        W64(count)
     End Sub
 
     Sub Fail(ex As Exception, token As Integer)
@@ -317,9 +305,9 @@ Public Class Tds
             msg = "Invalid " & If(num = 208, "object", "column") & " name '" & m.Groups(2).Value & "'."
         End If
         If msg.Length > 4000 Then msg = msg.Substring(0, 4000)
-        W8(&HAA) : W16(12 + 2 * (msg.Length + srv.Length) + If(v72, 4, 2))
+        W8(&HAA) : W16(12 + 2 * (msg.Length + srv.Length) + 4)
         W32(num) : W8(1) : W8(16) : W16(msg.Length) : o.Write(Encoding.Unicode.GetBytes(msg)) : BVar(srv) : BVar("")
-        If v72 Then W32(1) Else W16(1)
+        W32(1)
         Done(token, 2, 0, 0)
     End Sub
 
@@ -327,7 +315,7 @@ Public Class Tds
     Sub Rows(r As Result)
         W8(&H81) : W16(r.Names.Length)
         For i = 0 To r.Names.Length - 1
-            If v72 Then W32(0) Else W16(0)
+            W32(0)
             W16(1)
             Dim t = r.Types(i)
             Select Case True

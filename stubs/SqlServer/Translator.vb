@@ -22,23 +22,17 @@ Public Class Tok
     Public Function IsOp(s As String) As Boolean
         Return K = TK.Op AndAlso T = s
     End Function
-    Public ReadOnly Property U As String
-        Get
-            Return T.ToUpperInvariant()
-        End Get
-    End Property
+    Public Function U() As String
+        Return T.ToUpperInvariant()
+    End Function
     ''' <summary>+1 for "(" and CASE, -1 for ")" and END.</summary>
-    Public ReadOnly Property Dp As Integer
-        Get
-            Return If(IsOp("(") OrElse Kw("CASE"), 1, If(IsOp(")") OrElse Kw("END"), -1, 0))
-        End Get
-    End Property
+    Public Function Dp() As Integer
+        Return If(IsOp("(") OrElse Kw("CASE"), 1, If(IsOp(")") OrElse Kw("END"), -1, 0))
+    End Function
     ''' <summary>A table, column or alias name (not a keyword).</summary>
-    Public ReadOnly Property IsName As Boolean
-        Get
-            Return K = TK.QId OrElse (K = TK.Id AndAlso Not Sql.Keywords.Contains(T))
-        End Get
-    End Property
+    Public Function IsName() As Boolean
+        Return K = TK.QId OrElse (K = TK.Id AndAlso Not Sql.Keywords.Contains(T))
+    End Function
 End Class
 
 ''' <summary>One expression of a select list.</summary>
@@ -55,8 +49,7 @@ Public Module Sql
         "THEN", "ELSE", "END", "BETWEEN", "LIKE", "EXISTS", "INTO", "VALUES", "SET", "UPDATE", "DELETE", "INSERT", "DESC",
         "ASC", "WITH", "OUTPUT", "ESCAPE", "COLLATE", "LIMIT", "EXCEPT", "INTERSECT"}
     ReadOnly Hints As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {
-        "NOLOCK", "READUNCOMMITTED", "UPDLOCK", "ROWLOCK", "HOLDLOCK", "TABLOCK", "TABLOCKX", "PAGLOCK", "XLOCK",
-        "READPAST", "READCOMMITTED", "REPEATABLEREAD", "SERIALIZABLE", "NOWAIT", "INDEX", "FORCESEEK"}
+        "NOLOCK", "READUNCOMMITTED", "UPDLOCK", "ROWLOCK", "HOLDLOCK", "TABLOCK", "XLOCK", "READPAST", "INDEX"}
     ''' <summary>Declared type of each column name (normalised), over all tables.</summary>
     Public ReadOnly Cols As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
 
@@ -215,16 +208,15 @@ Public Module Sql
         Select Case t.U
             Case "SELECT"
                 If prev.Kw("UNION", "ALL", "EXCEPT", "INTERSECT") OrElse first.Kw("WITH") Then Return False
-                If first.Kw("INSERT") AndAlso Not cur.Any(Function(x) x.Kw("VALUES", "SELECT")) Then Return False
-                Return Not (first.Kw("CREATE") AndAlso cur.Any(Function(x) x.Kw("VIEW")))
+                Return Not (first.Kw("INSERT") AndAlso Not cur.Any(Function(x) x.Kw("VALUES", "SELECT")))
             Case "INSERT", "UPDATE", "DELETE"
-                Return Not prev.Kw("ON") AndAlso Not (first.Kw("CREATE") AndAlso cur.Any(Function(x) x.Kw("TRIGGER")))
+                Return Not prev.Kw("ON")
             Case "SET"
                 If first.Kw("UPDATE") AndAlso Not cur.Any(Function(x) x.Kw("SET")) Then Return False
                 Return Not prev.Kw("DELETE", "UPDATE")
             Case "DROP", "ADD"
                 Return Not first.Kw("ALTER") AndAlso t.Kw("DROP")
-            Case "DECLARE", "CREATE", "ALTER", "TRUNCATE", "EXEC", "EXECUTE", "PRINT", "BEGIN", "COMMIT", "ROLLBACK", "USE"
+            Case "DECLARE", "CREATE", "ALTER", "EXEC", "EXECUTE", "PRINT", "BEGIN", "COMMIT", "ROLLBACK", "USE"
                 Return True
         End Select
         Return False
@@ -324,20 +316,6 @@ Public Module Sql
             Case TK.Raw : Return ""
         End Select
         If (f.IsOp("-") OrElse f.IsOp("+")) Then Return Ty(ts, a + 1, b, pt)
-        If f.Kw("CASE") Then
-            Dim dd = 0, st = -1
-            For j = a + 1 To b
-                Dim t = ts(j)
-                If dd = 0 AndAlso st >= 0 AndAlso t.Kw("WHEN", "ELSE", "END") Then
-                    Dim x = Ty(ts, st, j - 1, pt)
-                    If x <> "" Then Return x
-                    st = -1
-                End If
-                If dd = 0 AndAlso t.Kw("THEN", "ELSE") Then st = j + 1
-                dd += t.Dp
-            Next
-            Return ""
-        End If
         If f.K = TK.Id AndAlso Nx(ts, a + 1, "(") Then
             Dim c = Close(ts, a + 1), args = Parts(ts, a + 2, c - 1)
             Select Case f.U
@@ -347,8 +325,6 @@ Public Module Sql
                         d2 += ts(j).Dp
                         If d2 = 0 AndAlso ts(j).Kw("AS") Then Return NormType(String.Concat(ts.GetRange(j + 1, c - j - 1).Select(Function(x) x.T)))
                     Next
-                Case "CONVERT"
-                    If args.Count > 0 Then Return NormType(String.Concat(ts.GetRange(args(0)(0), args(0)(1) - args(0)(0) + 1).Select(Function(x) x.T)))
                 Case "ISNULL", "IFNULL", "COALESCE", "NULLIF", "MAX", "MIN", "SUM", "AVG", "ABS", "ROUND"
                     For Each p In args
                         Dim x = Ty(ts, p(0), p(1), pt)
@@ -392,11 +368,7 @@ Public Module Sql
             Dim it As New Item With {.A = p(0), .B = p(1)}
             r.Add(it)
             If ts(it.B).IsOp("*") Then it.Star = True : Continue For
-            Dim f = ts(it.A)
-            If it.B > it.A + 1 AndAlso ts(it.A + 1).IsOp("=") AndAlso (f.IsName OrElse f.K = TK.Str) Then
-                it.Name = f.T
-                it.A += 2
-            ElseIf it.B > it.A AndAlso (ts(it.B).IsName OrElse ts(it.B).K = TK.Str) Then
+            If it.B > it.A AndAlso (ts(it.B).IsName OrElse ts(it.B).K = TK.Str) Then
                 Dim pv = ts(it.B - 1)
                 If pv.Kw("AS") Then
                     it.Name = ts(it.B).T : it.B -= 2
@@ -441,19 +413,10 @@ Public Module Sql
             If k + 1 >= ts.Count OrElse Not ts(k).Kw("TOP") Then Continue While
             Dim e = k + 1
             If ts(e).IsOp("(") Then e = Close(ts, e)
-            Dim lim = ts.GetRange(k + 1, e - k), e2 = e + 1
-            If e2 < ts.Count AndAlso ts(e2).Kw("PERCENT") Then e2 += 1
-            If e2 + 1 < ts.Count AndAlso ts(e2).Kw("WITH") AndAlso ts(e2 + 1).Kw("TIES") Then e2 += 2
-            ts.RemoveRange(k, e2 - k)
-            Dim j = i + 1, d = 0
-            While j < ts.Count
-                If ts(j).IsOp("(") Then d += 1
-                If ts(j).IsOp(")") Then
-                    If d = 0 Then Exit While
-                    d -= 1
-                End If
-                If d = 0 AndAlso ts(j).Kw("UNION", "EXCEPT", "INTERSECT") Then Exit While
-                j += 1
+            Dim lim = ts.GetRange(k + 1, e - k), j = i + 1, d = 0
+            ts.RemoveRange(k, e - k + 1)
+            While j < ts.Count AndAlso d + ts(j).Dp >= 0 AndAlso Not (d = 0 AndAlso ts(j).Kw("UNION", "EXCEPT", "INTERSECT"))
+                d += ts(j).Dp : j += 1
             End While
             ts.Insert(j, New Tok(TK.Id, "LIMIT")) : ts.InsertRange(j + 1, lim)
         End While
@@ -482,50 +445,9 @@ Public Module Sql
                             Exit For
                         End If
                     Next
-                Case "CONVERT"
-                    Dim p = Parts(ts, i + 2, c - 1)
-                    If p.Count >= 2 Then
-                        Dim tyText = String.Concat(ts.GetRange(p(0)(0), p(0)(1) - p(0)(0) + 1).Select(Function(x) x.T))
-                        Dim nw = ts.GetRange(p(1)(0), p(1)(1) - p(1)(0) + 1)
-                        nw.Add(New Tok(TK.Op, ",")) : nw.Add(New Tok(TK.Str, tyText))
-                        ts.RemoveRange(i + 2, c - i - 2) : ts.InsertRange(i + 2, nw)
-                        t.T = "TCAST"
-                    End If
             End Select
         End While
     End Sub
-
-    ''' <summary>INSERT T ... becomes INSERT INTO T ...</summary>
-    Public Sub FixInsert(ts As List(Of Tok))
-        If Not ts(1).Kw("INTO") Then ts.Insert(1, New Tok(TK.Id, "INTO"))
-    End Sub
-
-    ''' <summary>One column of CREATE TABLE or ALTER TABLE ADD, for SQLite; isDate tells a datetime column.</summary>
-    Public Function ColDef(dt As List(Of Tok), hasIdentity As Boolean, ByRef isDate As Boolean) As String
-        Dim e = 1
-        While e < dt.Count AndAlso Not dt(e).Kw("IDENTITY", "NOT", "NULL", "DEFAULT", "CONSTRAINT", "PRIMARY", "UNIQUE", "COLLATE", "CHECK", "REFERENCES", "FOREIGN")
-            e += 1
-        End While
-        Dim tyText = Regex.Replace(String.Concat(dt.GetRange(1, e - 1).Select(Function(x) x.T)), "\(\s*max\s*\)", "(2147483647)", RegexOptions.IgnoreCase)
-        Dim name = Emit({dt(0)})
-        If dt.Any(Function(x) x.Kw("IDENTITY")) Then Return name & " INTEGER PRIMARY KEY AUTOINCREMENT"
-        Dim rest = dt.GetRange(e, dt.Count - e)
-        Dim ci = rest.FindIndex(Function(x) x.Kw("COLLATE"))
-        If ci >= 0 Then rest.RemoveRange(ci, 2)
-        Dim di = rest.FindIndex(Function(x) x.Kw("DEFAULT"))
-        If di >= 0 AndAlso di + 1 < rest.Count Then
-            Dim de = If(rest(di + 1).IsOp("("), Close(rest, di + 1), OperandEnd(rest, di + 1))
-            rest.Insert(de + 1, New Tok(TK.Op, ")")) : rest.Insert(di + 1, New Tok(TK.Op, "("))
-        End If
-        Dim pk = rest.FindIndex(Function(x) x.Kw("PRIMARY"))
-        If hasIdentity AndAlso pk >= 0 Then rest(pk) = New Tok(TK.Id, "UNIQUE") : rest.RemoveAt(pk + 1)
-        FixFuncs(rest)
-        Dim nt = NormType(tyText)
-        ' "real" in the type name gives the column REAL affinity, so 5 / 100 stays 0.05 as in SQL Server
-        If nt.StartsWith("decimal") Then tyText = Regex.Replace(tyText, "^(\w+)", "$1 real")
-        isDate = nt = "datetime"
-        Return name & " " & tyText & " " & Emit(rest) & If(nt = "nvarchar", " COLLATE TRCI", "")
-    End Function
 
     ''' <summary>CREATE TABLE for SQLite, plus triggers that keep its datetime columns in one text form.</summary>
     Public Function CreateTable(ts As List(Of Tok), trig As List(Of String)) As String
@@ -546,9 +468,28 @@ Public Module Sql
                 If hasId AndAlso k >= 0 Then dt(k) = New Tok(TK.Id, "UNIQUE") : dt.RemoveAt(k + 1)
                 FixFuncs(dt) : outp.Add(Emit(dt)) : Continue For
             End If
-            Dim isDate = False
-            outp.Add(ColDef(dt, hasId, isDate))
-            If isDate Then dates.Add(Emit({dt(0)}))
+            ' column: name type [options]; text columns compare case-insensitively (TRCI)
+            Dim e = 1
+            While e < dt.Count AndAlso Not dt(e).Kw("IDENTITY", "NOT", "NULL", "DEFAULT", "CONSTRAINT", "PRIMARY", "UNIQUE", "COLLATE", "CHECK", "REFERENCES")
+                e += 1
+            End While
+            Dim tyText = Regex.Replace(String.Concat(dt.GetRange(1, e - 1).Select(Function(x) x.T)), "\(\s*max\s*\)", "(2147483647)", RegexOptions.IgnoreCase)
+            Dim name = Emit({dt(0)}), nt = NormType(tyText), rest = dt.GetRange(e, dt.Count - e)
+            If dt.Any(Function(x) x.Kw("IDENTITY")) Then outp.Add(name & " INTEGER PRIMARY KEY AUTOINCREMENT") : Continue For
+            Dim ci = rest.FindIndex(Function(x) x.Kw("COLLATE"))
+            If ci >= 0 Then rest.RemoveRange(ci, 2)
+            Dim di = rest.FindIndex(Function(x) x.Kw("DEFAULT"))
+            If di >= 0 AndAlso di + 1 < rest.Count Then
+                Dim de = If(rest(di + 1).IsOp("("), Close(rest, di + 1), OperandEnd(rest, di + 1))
+                rest.Insert(de + 1, New Tok(TK.Op, ")")) : rest.Insert(di + 1, New Tok(TK.Op, "("))
+            End If
+            Dim pk = rest.FindIndex(Function(x) x.Kw("PRIMARY"))
+            If hasId AndAlso pk >= 0 Then rest(pk) = New Tok(TK.Id, "UNIQUE") : rest.RemoveAt(pk + 1)
+            FixFuncs(rest)
+            ' "real" in the type name gives the column REAL affinity, so 5 / 100 stays 0.05 as in SQL Server
+            If nt.StartsWith("decimal") Then tyText = Regex.Replace(tyText, "^(\w+)", "$1 real")
+            If nt = "datetime" Then dates.Add(name)
+            outp.Add(name & " " & tyText & " " & Emit(rest) & If(nt = "nvarchar", " COLLATE TRCI", ""))
         Next
         If dates.Count > 0 Then
             Dim sets = String.Join(", ", dates.Select(Function(x) x & " = TDT(" & x & ")"))
