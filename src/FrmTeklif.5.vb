@@ -317,6 +317,7 @@ SELECT TOP 1 * FROM ADRESLER WHERE ADRMODUL='" & ObredexCommon.Obredex.Enums.Mod
 
                     If reader.Read() Then
                         SilmeIzni = reader("TEKFISILKKULKOD").ToString().Trim()
+                        reader.Close()
 
                         ' Any other user is stopped before anything is deleted, and the connection
                         ' is closed on the way out.

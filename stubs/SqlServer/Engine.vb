@@ -253,12 +253,6 @@ Public Module Db
             Exec0(CreateTable(st, trig))
             For Each t In trig : Exec0(t) : Next
         Else
-            st.RemoveAll(Function(x) x.Kw("CLUSTERED", "NONCLUSTERED"))
-            If st.Any(Function(x) x.Kw("INDEX")) Then
-                Dim p = st.FindIndex(Function(x) x.IsOp("("))
-                If p > 0 Then st.RemoveRange(Close(st, p) + 1, st.Count - Close(st, p) - 1)
-            End If
-            FixFuncs(st)
             Exec0(Emit(st))
         End If
         Refresh()

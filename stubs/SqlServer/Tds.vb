@@ -129,12 +129,9 @@ Public Class Tds
         Flush()
     End Sub
 
+    ''' <summary>Length of ALL_HEADERS, which TDS 7.2 and later put before each request.</summary>
     Function Headers(d As Byte()) As Integer
-        If d.Length >= 4 Then
-            Dim n = BitConverter.ToInt32(d, 0)
-            If n >= 4 AndAlso n <= d.Length Then Return n
-        End If
-        Return 0
+        Return BitConverter.ToInt32(d, 0)
     End Function
 
     Sub Batch(d As Byte())
@@ -151,27 +148,25 @@ Public Class Tds
             name = Encoding.Unicode.GetString(d, p, nl * 2) : p += nl * 2
         End If
         p += 2
-        Dim names As New List(Of String), vals As New List(Of Object), tys As New List(Of String)
+        ' sp_executesql: the statement, the parameter declarations, then the parameters by name
+        Dim pars As New Dictionary(Of String, Object), types As New Dictionary(Of String, String), stmt As Object = Nothing
         Try
-            While p < d.Length AndAlso d(p) <> &H80 AndAlso d(p) <> &HFF
-                Dim n = d(p)
-                names.Add(Encoding.Unicode.GetString(d, p + 1, n * 2).ToUpperInvariant())
-                p += 2 + n * 2
-                Dim ty As String = ""
-                vals.Add(Param(d, p, ty)) : tys.Add(ty)
-            End While
-            If Not (name = "#10" OrElse name.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase)) OrElse vals.Count = 0 Then
+            If Not (name = "#10" OrElse name.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase)) Then
                 Throw New SqlError("Only sp_executesql is supported by the SQL Server stand-in, not " & name & ".", 2812)
             End If
+            Dim i = 0
+            While p < d.Length AndAlso d(p) <> &H80 AndAlso d(p) <> &HFF
+                Dim n = d(p), k = "@" & Encoding.Unicode.GetString(d, p + 1, n * 2).ToUpperInvariant().TrimStart("@"c), ty = ""
+                p += 2 + n * 2
+                Dim v = Param(d, p, ty)
+                If i = 0 Then stmt = v
+                If i >= 2 Then pars(k) = v : types(k) = ty
+                i += 1
+            End While
         Catch ex As Exception
             Fail(ex, &HFE) : Flush() : Return
         End Try
-        Dim pars As New Dictionary(Of String, Object), types As New Dictionary(Of String, String)
-        For i = 2 To vals.Count - 1
-            Dim k = If(names(i).StartsWith("@"), names(i), "@" & names(i))
-            pars(k) = vals(i) : types(k) = tys(i)
-        Next
-        Exec(ToStr(vals(0)), pars, types, True)
+        Exec(ToStr(stmt), pars, types, True)
     End Sub
 
     ''' <summary>Reads one RPC parameter value (TYPE_INFO and data) as a value SQLite can bind.</summary>
@@ -180,7 +175,7 @@ Public Class Tds
         p += 1
         Select Case t
             Case &H26, &H68, &H6D, &H6F
-                ty = TypeName(t, d(p))
+                ty = If(t = &H26, If(d(p) = 8, "bigint", "int"), If(t = &H68, "bit", If(t = &H6D, "float", "datetime")))
                 n = d(p + 1) : p += 2 + n
                 Return If(n = 0, DBNull.Value, Fixed(t, d, p - n, n))
             Case &H6A, &H6C
@@ -215,16 +210,6 @@ Public Class Tds
                 Return If(t = &HE7 OrElse t = &HEF OrElse t = &H63, Encoding.Unicode.GetString(bytes), Encoding.Latin1.GetString(bytes))
         End Select
         Throw New SqlError("Parameter type 0x" & t.ToString("X2") & " is not supported by the SQL Server stand-in.")
-    End Function
-
-    Shared Function TypeName(t As Integer, n As Integer) As String
-        Select Case t
-            Case &H26 : Return If(n = 8, "bigint", "int")
-            Case &H68 : Return "bit"
-            Case &H6D : Return "float"
-            Case &H6F : Return "datetime"
-        End Select
-        Return "nvarchar"
     End Function
 
     Shared Function Fixed(t As Integer, d As Byte(), p As Integer, n As Integer) As Object

@@ -47,7 +47,7 @@ Public Module Sql
         "SELECT", "FROM", "WHERE", "AND", "OR", "NOT", "IN", "IS", "NULL", "AS", "ON", "JOIN", "LEFT", "RIGHT", "INNER",
         "OUTER", "CROSS", "FULL", "GROUP", "ORDER", "BY", "HAVING", "UNION", "ALL", "DISTINCT", "TOP", "CASE", "WHEN",
         "THEN", "ELSE", "END", "BETWEEN", "LIKE", "EXISTS", "INTO", "VALUES", "SET", "UPDATE", "DELETE", "INSERT", "DESC",
-        "ASC", "WITH", "OUTPUT", "ESCAPE", "COLLATE", "LIMIT", "EXCEPT", "INTERSECT"}
+        "ASC", "WITH", "LIMIT", "EXCEPT", "INTERSECT"}
     ReadOnly Hints As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {
         "NOLOCK", "READUNCOMMITTED", "UPDLOCK", "ROWLOCK", "HOLDLOCK", "TABLOCK", "XLOCK", "READPAST", "INDEX"}
     ''' <summary>Declared type of each column name (normalised), over all tables.</summary>
@@ -90,10 +90,6 @@ Public Module Sql
             ElseIf Char.IsDigit(c) OrElse (c = "."c AndAlso Char.IsDigit(nx)) Then
                 Dim j = i
                 While j < n AndAlso (Char.IsDigit(s(j)) OrElse s(j) = "."c) : j += 1 : End While
-                If j + 1 < n AndAlso (s(j) = "e"c OrElse s(j) = "E"c) AndAlso (Char.IsDigit(s(j + 1)) OrElse s(j + 1) = "-"c OrElse s(j + 1) = "+"c) Then
-                    j += 2
-                    While j < n AndAlso Char.IsDigit(s(j)) : j += 1 : End While
-                End If
                 r.Add(New Tok(TK.Num, s.Substring(i, j - i))) : i = j
             ElseIf Char.IsLetter(c) OrElse c = "_"c OrElse c = "#"c Then
                 Dim j = i
@@ -310,7 +306,7 @@ Public Module Sql
         Dim f = ts(a)
         Select Case f.K
             Case TK.Str : Return "nvarchar"
-            Case TK.Num : Return If(f.T.Contains("."c) OrElse f.T.ToUpperInvariant().Contains("E"c), "decimal", "int")
+            Case TK.Num : Return If(f.T.Contains("."c), "decimal", "int")
             Case TK.Blob : Return "varbinary"
             Case TK.Par : Return If(f.T = "@@IDENTITY", "decimal(38,0)", PType(pt, f.T))
             Case TK.Raw : Return ""
@@ -458,12 +454,7 @@ Public Module Sql
         Dim outp As New List(Of String), dates As New List(Of String)
         For Each d In defs
             Dim dt = ts.GetRange(d(0), d(1) - d(0) + 1)
-            Dim w = dt.FindIndex(Function(x) x.Kw("WITH"))
-            If w > 0 AndAlso Nx(dt, w + 1, "(") Then dt.RemoveRange(w, Close(dt, w + 1) - w + 1)
-            Dim o = dt.FindIndex(Function(x) x.Kw("ON"))
-            If o > 0 AndAlso o + 1 < dt.Count AndAlso dt(o + 1).U = "PRIMARY" Then dt.RemoveRange(o, 2)
-            If dt(0).Kw("CONSTRAINT", "PRIMARY", "UNIQUE", "FOREIGN", "CHECK", "INDEX") Then
-                If dt.Any(Function(x) x.Kw("INDEX")) Then Continue For
+            If dt(0).Kw("CONSTRAINT", "PRIMARY", "UNIQUE", "FOREIGN", "CHECK") Then
                 Dim k = dt.FindIndex(Function(x) x.Kw("PRIMARY"))
                 If hasId AndAlso k >= 0 Then dt(k) = New Tok(TK.Id, "UNIQUE") : dt.RemoveAt(k + 1)
                 FixFuncs(dt) : outp.Add(Emit(dt)) : Continue For
