@@ -17,13 +17,6 @@ Public Class ListeTests
         Return f
     End Function
 
-    Private Shared Function Satir(v As GridView, id As Integer) As Integer
-        For i = 0 To v.DataRowCount - 1
-            If CInt(v.GetRowCellValue(i, "TEKFISID")) = id Then Return i
-        Next
-        Return -1
-    End Function
-
     ''' <summary>The colour the form's RowStyle gives a row as the grid draws it.</summary>
     Private Shared Function Renk(f As DalneLor.FrmListTeklif, satir As Integer) As Color
         Dim sonuc As Color = Color.Empty
@@ -38,17 +31,6 @@ Public Class ListeTests
 
     Private Shared Sub Aktivite(id As Integer, durum As String)
         Sql("INSERT INTO TEKAKT (TEKAKTREFNO,TEKAKTSIRANO,TEKAKTMODUL,TEKAKTTAR,TEKAKTDURUMU) VALUES (@ID,1,1003,@TAR,@D)", "@ID", id, "@TAR", Now, "@D", durum)
-    End Sub
-
-    ''' <summary>Runs a with the user's permission code set to kod, as if another user had logged in.</summary>
-    Private Shared Sub Yetkili(kod As String, a As Action)
-        Dim eski = ObredexCommon.Islemler.KulInfo.KULYETKIKOD
-        ObredexCommon.Islemler.KulInfo.KULYETKIKOD = kod
-        Try
-            a()
-        Finally
-            ObredexCommon.Islemler.KulInfo.KULYETKIKOD = eski
-        End Try
     End Sub
 
     <Fact>

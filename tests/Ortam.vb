@@ -1,4 +1,5 @@
 Imports System.Threading
+Imports DevExpress.XtraGrid.Views.Grid
 Imports ObredexCommon.Obredex.Editors
 
 ''' <summary>
@@ -69,6 +70,25 @@ Public Module Ortam
                    f.Dispose()
                Next
            End Sub)
+    End Sub
+
+    ''' <summary>The row handle of quote id in a list of quotes.</summary>
+    Public Function Satir(v As GridView, id As Integer) As Integer
+        For i = 0 To v.DataRowCount - 1
+            If CInt(v.GetRowCellValue(i, "TEKFISID")) = id Then Return i
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>Runs a with the user's permission code set to kod, as if another user had logged in.</summary>
+    Public Sub Yetkili(kod As String, a As Action)
+        Dim eski = ObredexCommon.Islemler.KulInfo.KULYETKIKOD
+        ObredexCommon.Islemler.KulInfo.KULYETKIKOD = kod
+        Try
+            a()
+        Finally
+            ObredexCommon.Islemler.KulInfo.KULYETKIKOD = eski
+        End Try
     End Sub
 
     ''' <summary>Runs sql with name/value parameter pairs on the test database.</summary>

@@ -197,4 +197,64 @@ Public Class TeklifTests
                Assert.Equal("LVL-XS40 DBR-300S-1", v.GetRowCellValue(0, "TEKHARSTKKOD") & " " & v.GetRowCellValue(1, "TEKHARSTKKOD"))
            End Sub)
     End Sub
+    <Fact>
+    Public Sub ListLoadsTheChosenQuoteOnlyWithEditPermission()
+        Dim id = TeklifYaz("C002", Now)
+        Dim acilan As Integer = 0
+        Ui(Sub()
+               Dim f = Yeni()
+               Diyalog(Of DalneLor.FrmListTeklif)(Sub(d)
+                                                      acilan += 1
+                                                      d.GridObmelioListFisTeklif.FocusedRowHandle = Satir(d.GridObmelioListFisTeklif, id)
+                                                      d.BarButtonItem2.PerformClick()
+                                                  End Sub)
+               f.btnListe.PerformClick()
+               Assert.Equal($"{id} C002", f.txtId.Text & " " & f.txtCarKod.Text)
+               Yetkili("OKUMA", Sub() Yeni().btnListe.PerformClick())
+           End Sub)
+        Assert.Equal(1, acilan)
+        Assert.Contains(Messages.Log, Function(m) m.Contains("TeklifDuzenleme"))
+    End Sub
+
+    <Fact>
+    Public Sub PrintNeedsThePrintPermission()
+        Dim id = TeklifYaz("C001", Now)
+        SatirYaz(id, "LVL-XS40", 1, 100, 0)
+        Ui(Sub()
+               Eski(id).btnEnglishTeklif.PerformClick()
+               Assert.Equal("RprInvoice", Application.OpenForms.OfType(Of DevExpress.XtraReports.UI.ReportPreviewForm).Single.Report.Pages(0).Report.GetType.Name)
+               Yetkili("OKUMA", Sub() Eski(id).btnTurkishTeklif.PerformClick())
+               Assert.Single(Application.OpenForms.OfType(Of DevExpress.XtraReports.UI.ReportPreviewForm))
+           End Sub)
+        Assert.Contains(Messages.Log, Function(m) m.Contains("Yazdir"))
+    End Sub
+
+    <Fact>
+    Public Sub LeavingTheCurrencyTakesItsLatestSellingRate()
+        Sql("INSERT INTO DOVIZKUR (DOVKOD,DOVTAR,DOVALIS,DOVSATIS) VALUES ('USD',@T,40,41.5)", "@T", Now.AddDays(3))
+        Ui(Sub()
+               Dim f = Yeni()
+               Dim ayril = GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+               f.txtDovKod.Text = "USD"
+               ayril.Invoke(f.txtDovKod, {EventArgs.Empty})
+               Assert.Equal(41.5D, CDec(f.txtDovKur.EditValue))
+               f.txtDovKod.Text = "EUR"
+               ayril.Invoke(f.txtDovKod, {EventArgs.Empty})
+               Assert.Equal(0D, CDec(f.txtDovKur.EditValue))
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UnsavedChangesAskBeforeANewQuote()
+        Ui(Sub()
+               Dim f = Yeni()
+               f.txtKonu.Text = "Kaydedilmedi"
+               Messages.Answers.Enqueue(DialogResult.Cancel)
+               f.btnYeni.PerformClick()
+               Assert.Equal("Kaydedilmedi", f.txtKonu.Text)
+               f.btnYeni.PerformClick()
+               Assert.Equal("", f.txtKonu.Text)
+           End Sub)
+        Assert.Equal(2, Messages.Log.Count)
+    End Sub
 End Class
