@@ -190,7 +190,7 @@ Partial Public Class FrmTeklif
         End Try
     End Sub
 
-    Private Sub BarButtonItem5_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYapistir.ItemClick, btnDisaVer.ItemClick
+    Private Sub BarButtonItem5_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYapistir.ItemClick
         Dim TableCopy As New DataTable
         With TableCopy.Columns
             .Add("KOD", GetType(String))

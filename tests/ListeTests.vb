@@ -147,4 +147,18 @@ Public Class ListeTests
                Yetkili("YOK", Sub() Assert.Null(CType(DalneLor.Example.Host.FormAc("FrmTeklifKalList"), DalneLor.FrmTeklifKalList).GridControl2.DataSource))
            End Sub)
     End Sub
+    <Fact>
+    Public Sub ExportWritesTheQuoteList()
+        Dim id = TeklifYaz("C001", Now)
+        Dim dosya = IO.Path.GetTempFileName
+        Ui(Sub()
+               Diyalog(Of ObredexForms.FrmExport)(Sub(d)
+                                                      d.Yol = dosya
+                                                      d.DisaVer()
+                                                  End Sub)
+               Liste().BarButtonItem5.PerformClick()
+           End Sub)
+        Assert.Equal(CInt(Deger("SELECT COUNT(*) FROM TMACTEKFIS")) + 1, IO.File.ReadAllLines(dosya).Length)
+        IO.File.Delete(dosya)
+    End Sub
 End Class

@@ -72,8 +72,8 @@ Public Class SiparisTests
     Public Sub OrderFormLoadsTheQuoteLinesWithTheirHeader()
         Dim id = Teklif()
         Assert.True(Siparis(id, Sub(s)
-                                    Assert.Equal({"Mamül LVL-XS40 2", "Opsiyon OPS-TOZ 1"}, Enumerable.Range(0, 2).Select(Function(i) Hucreler(s, "URUNTIP")(i) & " " & Hucreler(s, "TEKHARSTKKOD")(i) & " " & CDec(Hucreler(s, "TEKHARMIKTAR")(i))))
-                                    Assert.Equal(id & " T-TEST C001 Test Müşterisi USD 30 " & Today.ToShortDateString, String.Join(" ", s.txtId.Text, s.txtevrno.Text, s.txtCarKod.Text, s.txtCarUnvan.Text, s.txtDovKod.Text, CDec(s.txtDovKur.EditValue), CDate(s.txttar.EditValue).ToShortDateString))
+                                    Assert.Equal({"Mamül LVL-XS40 2", "Opsiyon OPS-TOZ 1"}, Enumerable.Range(0, 2).Select(Function(i) Hucreler(s, "URUNTIP")(i) & " " & Hucreler(s, "TEKHARSTKKOD")(i) & " " & CInt(Hucreler(s, "TEKHARMIKTAR")(i))))
+                                    Assert.Equal(id & " T-TEST C001 Test Müşterisi USD 30 " & Today.ToShortDateString, String.Join(" ", s.txtId.Text, s.txtevrno.Text, s.txtCarKod.Text, s.txtCarUnvan.Text, s.txtDovKod.Text, CInt(s.txtDovKur.EditValue), CDate(s.txttar.EditValue).ToShortDateString))
                                 End Sub))
     End Sub
 

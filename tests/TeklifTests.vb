@@ -177,7 +177,7 @@ Public Class TeklifTests
     End Sub
 
     <Fact>
-    Public Sub CopiedLinePastesAndLinesMoveUpAndDown()
+    Public Sub LineToolsCopyPasteMoveExportAndImport()
         Ui(Sub()
                Dim f = Yeni()
                Dim v = f.GridView1
@@ -195,6 +195,22 @@ Public Class TeklifTests
                v.FocusedRowHandle = 0
                f.btnAsagi.PerformClick()
                Assert.Equal("LVL-XS40 DBR-300S-1", v.GetRowCellValue(0, "TEKHARSTKKOD") & " " & v.GetRowCellValue(1, "TEKHARSTKKOD"))
+               Dim dosya = IO.Path.GetTempFileName
+               Diyalog(Of ObredexForms.FrmExport)(Sub(d)
+                                                      d.Yol = dosya
+                                                      d.DisaVer()
+                                                  End Sub)
+               f.btnDisaVer.PerformClick()
+               Assert.Equal(3, Satirlar(v).Length)
+               Assert.Contains("DBR-300S-1", IO.File.ReadAllText(dosya))
+               IO.File.WriteAllText(dosya, "OPS-TOZ" & vbTab & "2" & vbCrLf)
+               Diyalog(Of ObredexForms.FrmImports)(Sub(d)
+                                                       d.Yol = dosya
+                                                       d.Al()
+                                                   End Sub)
+               f.btnDisardanAl.PerformClick()
+               Assert.Equal("OPS-TOZ 2", v.GetRowCellValue(3, "TEKHARSTKKOD") & " " & CDec(v.GetRowCellValue(3, "TEKHARMIKTAR")).ToString("0.##"))
+               IO.File.Delete(dosya)
            End Sub)
     End Sub
     <Fact>
