@@ -113,7 +113,7 @@ Atla:
                     Dim TerTar As Date = If(GridView2.GetRowCellValue(i, "TEKHARTERMINTAR").ToString = "", CDate(Nothing), CDate(GridView2.GetRowCellValue(i, "TEKHARTERMINTAR").ToString))
                     Dim VadeTar As Date = If(GridView2.GetRowCellValue(i, "TEKHARVADETAR").ToString = "", CDate(Nothing), CDate(GridView2.GetRowCellValue(i, "TEKHARVADETAR").ToString))
 
-                    If False Then
+                    If TerTar.Year = 1 Or TerTar.Year = 1900 Then
                         Msg.Mesaj("Lütfen Termin Tarihi Giriniz ...", True)
                         GridView2.FocusedRowHandle = i
                         If Baglan.State = ConnectionState.Open Then Baglan.Close()
