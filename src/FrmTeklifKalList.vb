@@ -172,7 +172,7 @@ lEFT JOIN TMACTEKFIS WITH(NOLOCK)    ON TMACTEKFIS.TEKFISID = TMACTEKHAR.TEKHART
             Msg.Hata(ex)
         End Try
     End Sub
-    Private Sub GridControl2_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub GridControl2_KeyDown(sender As Object, e As KeyEventArgs) Handles GridControl2.KeyDown
         Try
             If e.KeyCode = Keys.Enter Then
                 GridControl2_DoubleClick(sender, e)

@@ -144,6 +144,10 @@ Public Class ListeTests
                Dim f = CType(DalneLor.Example.Host.FormAc("FrmTeklifKalList"), DalneLor.FrmTeklifKalList)
                Dim satir = CType(f.GridControl2.DataSource, DataTable).Select("TEKHARTEKFISID=" & id).Single
                Assert.Equal("DBR-300S-1 C002 Bekliyor Mamül Surfacer 300 S", satir("TEKHARSTKKOD") & " " & satir("TEKFISCARKOD") & " " & satir("DURUM") & " " & satir("URUNTIP") & " " & satir("STKACIK1"))
+               Dim v = f.GridObmelioListHarTeklif
+               v.FocusedRowHandle = Enumerable.Range(0, v.DataRowCount).First(Function(i) CInt(v.GetRowCellValue(i, "TEKHARTEKFISID")) = id)
+               GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.GridControl2, {New KeyEventArgs(Keys.Enter)})
+               Assert.Contains(Application.OpenForms.OfType(Of DalneLor.FrmTeklif), Function(t) t.txtId.Text = id.ToString)
                Yetkili("YOK", Sub() Assert.Null(CType(DalneLor.Example.Host.FormAc("FrmTeklifKalList"), DalneLor.FrmTeklifKalList).GridControl2.DataSource))
            End Sub)
     End Sub
