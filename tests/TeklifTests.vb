@@ -273,4 +273,25 @@ Public Class TeklifTests
            End Sub)
         Assert.Equal(2, Messages.Log.Count)
     End Sub
+    <Fact>
+    Public Sub CustomerCardsOpenForTheSelectedCustomerAndForANewProspect()
+        Dim acilan As New List(Of String)
+        Ui(Sub()
+               Dim f = Yeni()
+               f.txtCarKod.Text = "C001"
+               Diyalog(Of ObredexCariForms.FrmCariKart)(Sub(k)
+                                                           acilan.Add(k.Deger("CARUNVAN"))
+                                                           k.Close()
+                                                       End Sub)
+               f.btnCariKart.PerformClick()
+               Diyalog(Of ObredexCariForms.FrmCariKart)(Sub(k)
+                                                           k.Deger("SATKOD") = "P-YENI"
+                                                           k.Deger("SATUNVAN") = "Yeni Aday"
+                                                           k.Kaydet()
+                                                       End Sub)
+               f.BarButtonItem10.PerformClick()
+           End Sub)
+        Assert.Equal({"Anadolu Metal Sanayi A.Ş."}, acilan)
+        Assert.Equal("Yeni Aday", Deger("SELECT SATUNVAN FROM SATKART WHERE SATKOD='P-YENI'"))
+    End Sub
 End Class
