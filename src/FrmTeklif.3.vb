@@ -227,9 +227,10 @@ WHERE STKOPSTIP='" & i & "' and TEKHARSTKMAMKOD=@StkKod"
         Dim tr As SqlTransaction = Baglan.BeginTransaction
         Try
             Dim komut As New SqlCommand("", Baglan, tr)
-            Dim Gridler() As DataTable = {GridControl1.DataSource, GridControl2.DataSource, GridControl3.DataSource}
-            For Each dt As DataTable In Gridler
-                For Each dr As DataRow In dt.Select("TEKHARSTKKOD <> ''")
+            ' The rows of each grid that hold a stock code, in the order the grid shows them.
+            Dim Gridler = {GridView1, GridView2, GridView3}.Select(Function(v) Enumerable.Range(0, v.DataRowCount).Select(Function(i) v.GetDataRow(i)).Where(Function(r) r("TEKHARSTKKOD").ToString.Trim <> "").ToList).ToList
+            For Each Satirlar In Gridler
+                For Each dr As DataRow In Satirlar
                     If Not Sart(komut, dr("TEKHARSTKKOD").ToString.Trim) Then
                         tr.Rollback() : Baglan.Close() : Exit Sub
                     End If
@@ -292,7 +293,7 @@ DELETE FROM TMACTEKHAR WHERE TEKHARTEKFISID=@ID"
             Next
             For Tip As Integer = 0 To 2
                 Dim SiraNo As Integer = 0
-                For Each dr As DataRow In Gridler(Tip).Select("TEKHARSTKKOD <> ''")
+                For Each dr As DataRow In Gridler(Tip)
                     SiraNo += 1
                     komut.Parameters("@STKTIP").Value = Tip
                     komut.Parameters("@SIRANO").Value = SiraNo

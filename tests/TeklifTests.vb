@@ -47,12 +47,13 @@ Public Class TeklifTests
                f.txtCarKod.Text = "C001"
                f.txtKonu.Text = "Deneme"
                Yaz(f.GridView1, 0, "TEKHARSTKKOD", "LVL-XS40")
+               Yaz(f.GridView1, 1, "TEKHARSTKKOD", "DBR-300S-1")
                Yaz(f.GridView1, 0, "TEKHARMIKTAR", 2D)
                f.btnKaydet.PerformClick()
                id = CInt(f.txtId.Text)
                Dim g = Eski(id)
                Assert.Equal("Deneme", g.txtKonu.Text)
-               Assert.Equal({"LVL-XS40 2 48000 10 86400"}, Satirlar(g.GridView1))
+               Assert.Equal({"LVL-XS40 2 48000 10 86400", "DBR-300S-1 1 64000 10 57600"}, Satirlar(g.GridView1))
                Assert.Equal({"OPS-VAKUM 1 4200 5 3990", "OPS-KONV 1 3100 5 2945"}, Satirlar(g.GridView2))
                Assert.Equal(2, Satirlar(g.GridView3).Length)
                Yaz(g.GridView1, 0, "TEKHARMIKTAR", 1D)
@@ -60,7 +61,7 @@ Public Class TeklifTests
                g.btnKaydet.PerformClick()
            End Sub)
         Assert.Equal("ADMIN", Deger("SELECT TEKFISILKKULKOD FROM TMACTEKFIS WHERE TEKFISID=@ID", "@ID", id))
-        Assert.Equal({"0 1 LVL-XS40 1", "1 1 OPS-KONV 1", "2 1 SRF-ZIM-120 1", "2 2 SRF-FIRCA 1"},
+        Assert.Equal({"0 1 LVL-XS40 1", "0 2 DBR-300S-1 1", "1 1 OPS-KONV 1", "2 1 SRF-ZIM-120 1", "2 2 SRF-FIRCA 1"},
                      Sql("SELECT TEKHARSTKTIP,TEKHARSIRANO,TEKHARSTKKOD,TEKHARMIKTAR FROM TMACTEKHAR WHERE TEKHARTEKFISID=@ID ORDER BY TEKHARSTKTIP,TEKHARSIRANO", "@ID", id).Rows.Cast(Of DataRow).
                      Select(Function(r) $"{r(0)} {r(1)} {r(2)} {CDec(r(3)):0.##}"))
     End Sub
