@@ -239,7 +239,7 @@ WHERE STKOPSTIP='" & i & "' and TEKHARSTKMAMKOD=@StkKod"
             With komut.Parameters
                 .AddWithValue("@TAR", CDate(txtTar.EditValue))
                 .AddWithValue("@EVRNO", txtEvrNo.Text)
-                .AddWithValue("@ODEMESEKLI", If(txtOdemeSekli.EditValue, "").ToString)
+                .AddWithValue("@ODEMESEKLI", txtOdemeSekli.Text)
                 .AddWithValue("@TESLIMATSEKLI", CInt(If(txtteslimatsekli.EditValue, -1)))
                 .AddWithValue("@TESLIMATSURE", txtTeslimatSure.Text)
                 .AddWithValue("@GARANTISURE", txtGarantiSure.Text)
