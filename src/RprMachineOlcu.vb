@@ -2,6 +2,6 @@
 ''' Dimension pages: callers set XrPdfContent1.SourceUrl to the Ölçüler PDF.
 ''' </summary>
 Public Class RprMachineOlcu
-    Inherits DevExpress.XtraReports.UI.XtraReport
+    Inherits RprMachinePdf
 
 End Class

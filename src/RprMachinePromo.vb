@@ -2,6 +2,6 @@
 ''' Brochure pages: callers set XrPdfContent1.SourceUrl to the Tanitim PDF.
 ''' </summary>
 Public Class RprMachinePromo
-    Inherits DevExpress.XtraReports.UI.XtraReport
+    Inherits RprMachinePdf
 
 End Class

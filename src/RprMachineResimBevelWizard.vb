@@ -1,7 +1,7 @@
 ''' <summary>
-''' Bevel Wizard machine page: callers set the picture paths (picMakineGorsel, picIslenmemisParca, picIstasyon, picIslenmisParca) and labelStandart; one detail row per TSTKGENOZELLIK row, in the language of its DIL column.
+''' Bevel Wizard machine page, laid out by RprMachineResim.
 ''' </summary>
 Public Class RprMachineResimBevelWizard
-    Inherits DevExpress.XtraReports.UI.XtraReport
+    Inherits RprMachineResim
 
 End Class

@@ -1,7 +1,7 @@
 ''' <summary>
-''' Leveltech machine page: callers set the picture paths (picMakineGorsel, picIslenmemisParca, picIstasyon, picIslenmisParca) and labelStandart; one detail row per TSTKGENOZELLIK row, in the language of its DIL column.
+''' Leveltech machine page, laid out by RprMachineResim.
 ''' </summary>
 Public Class RprMachineResimLeveltech
-    Inherits DevExpress.XtraReports.UI.XtraReport
+    Inherits RprMachineResim
 
 End Class

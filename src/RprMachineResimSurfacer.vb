@@ -1,7 +1,7 @@
 ''' <summary>
-''' Surfacer machine page: callers set the picture paths (picMakineGorsel, picIslenmemisParca, picIstasyon, picIslenmisParca) and labelStandart; one detail row per TSTKGENOZELLIK row, in the language of its DIL column.
+''' Surfacer machine page, laid out by RprMachineResim.
 ''' </summary>
 Public Class RprMachineResimSurfacer
-    Inherits DevExpress.XtraReports.UI.XtraReport
+    Inherits RprMachineResim
 
 End Class

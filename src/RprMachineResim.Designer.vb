@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class RprMachineResimLeveltech
+Partial Class RprMachineResim
 
     'XtraReport overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -111,7 +111,7 @@ Partial Class RprMachineResimLeveltech
         Me.lblDeger.SizeF = New System.Drawing.SizeF(467.0!, 22.0!)
         Me.lblDeger.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleLeft
         '
-        'RprMachineResimLeveltech
+        'RprMachineResim
         '
         Me.Bands.AddRange(New DevExpress.XtraReports.UI.Band() {Me.TopMargin, Me.BottomMargin, Me.ReportHeader, Me.Detail})
         Me.Font = New DevExpress.Drawing.DXFont("Calibri", 9.75!)

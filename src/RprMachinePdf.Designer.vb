@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class RprMachineOlcu
+Partial Class RprMachinePdf
 
     'XtraReport overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -46,7 +46,7 @@ Partial Class RprMachineOlcu
         Me.XrPdfContent1.Name = "XrPdfContent1"
         Me.XrPdfContent1.SizeF = New System.Drawing.SizeF(827.0!, 1169.0!)
         '
-        'RprMachineOlcu
+        'RprMachinePdf
         '
         Me.Bands.AddRange(New DevExpress.XtraReports.UI.Band() {Me.TopMargin, Me.BottomMargin, Me.Detail})
         Me.Font = New DevExpress.Drawing.DXFont("Calibri", 9.75!)

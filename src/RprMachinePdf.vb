@@ -1,0 +1,7 @@
+''' <summary>
+''' A page that shows one PDF: callers set XrPdfContent1.SourceUrl.
+''' </summary>
+Public Class RprMachinePdf
+    Inherits DevExpress.XtraReports.UI.XtraReport
+
+End Class
