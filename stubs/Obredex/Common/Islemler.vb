@@ -58,9 +58,9 @@ Namespace ObredexCommon
     End Enum
 
     ''' <summary>Queries of the stand-ins that must not disturb a caller's connection (it may hold an open reader).</summary>
-    Friend Module Sorgu
+    Public Module Sorgu
         ''' <summary>Runs sql with name/value parameter pairs on a connection of its own.</summary>
-        Function Tablo(connectionString As String, sql As String, ParamArray p() As Object) As DataTable
+        Public Function Tablo(connectionString As String, sql As String, ParamArray p() As Object) As DataTable
             Using cn As New SqlConnection(connectionString), cmd As New SqlCommand(sql, cn)
                 For i = 0 To p.Length - 2 Step 2
                     cmd.Parameters.AddWithValue(CStr(p(i)), If(p(i + 1), DBNull.Value))

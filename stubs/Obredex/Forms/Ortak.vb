@@ -12,16 +12,7 @@ Namespace ObredexForms
 
         ''' <summary>Runs sql with name/value parameter pairs.</summary>
         Function Tablo(sql As String, ParamArray p() As Object) As DataTable
-            Using cn As New SqlConnection(Baglanti()), cmd As New SqlCommand(sql, cn)
-                For i = 0 To p.Length - 2 Step 2
-                    cmd.Parameters.AddWithValue(CStr(p(i)), If(p(i + 1), DBNull.Value))
-                Next
-                Dim dt As New DataTable
-                Using da As New SqlDataAdapter(cmd)
-                    da.Fill(dt)
-                End Using
-                Return dt
-            End Using
+            Return ObredexCommon.Sorgu.Tablo(Baglanti(), sql, p)
         End Function
 
         Function Msg() As ObredexCommon.Obredex.Editors.Messages
