@@ -232,7 +232,7 @@ WHERE STKOPSTIP='" & i & "' and TEKHARSTKMAMKOD=@StkKod"
             For Each Satirlar In Gridler
                 For Each dr As DataRow In Satirlar
                     If Not Sart(komut, dr("TEKHARSTKKOD").ToString.Trim) Then
-                        tr.Rollback() : Baglan.Close() : Exit Sub
+                        tr.Rollback() : Exit Sub
                     End If
                 Next
             Next
