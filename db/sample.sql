@@ -6,7 +6,7 @@ INSERT INTO STKKART (STKKOD, STKCINSI, STKOTOCIKFIY, STKACIK1, STKACIK2, STKACIK
 ('LDBR-M1 H2', 'M1 Lite H2 Çapak Alma Makinesi', 4, 'M1 Lite', 'H2', 'M1 Lite', 'H2 Deburring Machine', '', 'MAKINE', 'M1LITE', '', '', ''),
 ('BVL-8010-C-LR', 'Bevel Wizard 8010 Pah Kırma Makinesi', 4, 'Bevel Wizard', '8010-C-LR', 'Bevel Wizard', '8010-C-LR Beveling Machine', '', 'MAKINE', 'BEVEL', '', '', ''),
 ('DBR-DS-2510-MV', 'Surfacer D2510-MV Çapak Alma Makinesi', 4, 'Surfacer D Serisi', 'D2510-MV', 'Surfacer D Series', 'D2510-MV Deburring Machine', '', 'MAKINE', 'SURFACER', '', '', ''),
-('DBR-300S-1', 'Surfacer 300 S Çapak Alma Makinesi', 4, 'Surfacer 300 S', '300S-1', 'Surfacer 300 S', '300S-1 Deburring Machine', '', 'MAKINE', 'SURFACER', '', '', ''),
+('DBR-300S-1', 'Surfacer 300 S Çapak Alma Makinesi', 4, 'Surfacer 300 S', '300S-1', 'Surfacer 300 S', '300S-1 Deburring Machine', 'CE', 'MAKINE', 'SURFACER', '', '', ''),
 ('DBR-2510-MV', 'Surfacer 2510-MV Çapak Alma Makinesi', 4, 'Surfacer', '2510-MV', 'Surfacer', '2510-MV Deburring Machine', '', 'MAKINE', 'SURFACER', '', '', ''),
 ('OPS-VAKUM', 'Vakumlu Tabla', 18, 'Vakumlu Tabla', '', 'Vacuum Table', '', '', 'OPSIYON', '', '', '', ''),
 ('OPS-KONV', 'Giriş Konveyörü 2 m', 18, 'Giriş Konveyörü', '2 m', 'Infeed Conveyor', '2 m', '', 'OPSIYON', '', '', '', ''),

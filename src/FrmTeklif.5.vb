@@ -220,9 +220,9 @@ SELECT TOP 1 * FROM ADRESLER WHERE ADRMODUL='" & ObredexCommon.Obredex.Enums.Mod
 
                     If RecordCount = 1 Then
                         If txtMusteriTip.SelectedItem = "Kayıtlı" Then
-                            sorgu.CommandText = "select top 1 CARKOD from CARKART WITH(NOLOCK) where (CARKOD + CARUNVAN + CARYETKILI) LIKE '%' + @ARAMA + '%'"
+                            sorgu.CommandText = "select top 1 CARKOD from CARKART WITH(NOLOCK) where (CARKOD +' ' + CARUNVAN + ' ' + CARYETKILI) LIKE '%' + @ARAMA + '%'"
                         Else
-                            sorgu.CommandText = "select top 1 SATKOD AS CARKOD from SATKART WITH(NOLOCK) where (SATKOD + SATUNVAN + SATYETKILI) LIKE '%' + @ARAMA + '%'"
+                            sorgu.CommandText = "select top 1 SATKOD AS CARKOD from SATKART WITH(NOLOCK) where (SATKOD + ' ' + SATUNVAN + ' ' + SATYETKILI) LIKE '%' + @ARAMA + '%'"
                         End If
                         Dim reader2 As SqlDataReader
                         reader2 = sorgu.ExecuteReader

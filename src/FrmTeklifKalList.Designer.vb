@@ -319,6 +319,7 @@ Partial Class FrmTeklifKalList
         'colSTKACIK5
         '
         Me.colSTKACIK5.Caption = "Açıklama 5"
+        Me.colSTKACIK5.FieldName = "STKACIK5"
         Me.colSTKACIK5.Name = "colSTKACIK5"
         Me.colSTKACIK5.Visible = True
         Me.colSTKACIK5.VisibleIndex = 17

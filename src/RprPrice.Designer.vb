@@ -161,7 +161,7 @@ Partial Class RprPrice
         '
         'lblStokAd
         '
-        Me.lblStokAd.ExpressionBindings.AddRange(New DevExpress.XtraReports.UI.ExpressionBinding() {New DevExpress.XtraReports.UI.ExpressionBinding("BeforePrint", "Text", "[STOKCINS]")})
+        Me.lblStokAd.ExpressionBindings.AddRange(New DevExpress.XtraReports.UI.ExpressionBinding() {New DevExpress.XtraReports.UI.ExpressionBinding("BeforePrint", "Text", "[STOKCINS2]")})
         Me.lblStokAd.LocationFloat = New DevExpress.Utils.PointFloat(110.0!, 0.0!)
         Me.lblStokAd.Name = "lblStokAd"
         Me.lblStokAd.SizeF = New System.Drawing.SizeF(260.0!, 22.0!)

@@ -146,6 +146,7 @@ Public Class ListeTests
                Assert.Equal("DBR-300S-1 C002 Bekliyor Mamül Surfacer 300 S", satir("TEKHARSTKKOD") & " " & satir("TEKFISCARKOD") & " " & satir("DURUM") & " " & satir("URUNTIP") & " " & satir("STKACIK1"))
                Dim v = f.GridObmelioListHarTeklif
                v.FocusedRowHandle = Enumerable.Range(0, v.DataRowCount).First(Function(i) CInt(v.GetRowCellValue(i, "TEKHARTEKFISID")) = id)
+               Assert.Equal("CE", v.GetFocusedRowCellValue(f.colSTKACIK5.FieldName))
                GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.GridControl2, {New KeyEventArgs(Keys.Enter)})
                Assert.Contains(Application.OpenForms.OfType(Of DalneLor.FrmTeklif), Function(t) t.txtId.Text = id.ToString)
                Yetkili("YOK", Sub() Assert.Null(CType(DalneLor.Example.Host.FormAc("FrmTeklifKalList"), DalneLor.FrmTeklifKalList).GridControl2.DataSource))

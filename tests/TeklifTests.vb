@@ -132,7 +132,7 @@ Public Class TeklifTests
             Ui(Sub()
                    Dim f = Yeni()
                    Dim enter = GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                   f.txtCarKod.Text = "anadolu metal"
+                   f.txtCarKod.Text = "C001 Anadolu"
                    enter.Invoke(f.txtCarKod, {New KeyEventArgs(Keys.Return)})
                    Assert.Equal("C001 Anadolu Metal Sanayi A.Ş. Organize Sanayi Bölgesi 5. Cad. Bursa", $"{f.txtCarKod.Text} {f.txtCarUnvan.Text} {f.txtAdr1.Text} {f.txtIl.Text}")
                    Assert.Equal(5, f.pngLogo.Image.Width)

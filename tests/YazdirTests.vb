@@ -47,6 +47,7 @@ Public Class YazdirTests
     <Fact>
     Public Sub TurkishAndEnglishDocumentsHoldQuotePriceSheetAndMachinePages()
         Dim id = Teklif("LVL-XS40")
+        SatirYaz(id, "OPS-VAKUM", 1, 4200D, 5D, 1)
         Dim tr = Yazdir(id, "btnTurkishTeklif")
         Assert.Equal("RprTeklif RprFiyat RprMachineResimLeveltech", Raporlar(tr))
         Assert.Contains(tr.Pages(0).Texts, Function(t) t.Contains("T-TEST"))
@@ -54,6 +55,7 @@ Public Class YazdirTests
         Assert.Contains(tr.Pages(2).Texts, Function(t) t.Contains("Çalışma Genişliği"))
         Dim en = Yazdir(id, "btnEnglishTeklif")
         Assert.Equal("RprInvoice RprPrice RprMachineResimLeveltech", Raporlar(en))
+        Assert.Contains(en.Pages(1).Texts, Function(t) t.Trim = "Vacuum Table")
         Assert.Contains("Machine Properties", en.Pages(2).Texts)
         Assert.Contains(en.Pages(2).Texts, Function(t) t.Contains("Working Width"))
     End Sub
