@@ -147,7 +147,11 @@ Public Class ListeTests
                Dim v = f.GridObmelioListHarTeklif
                v.FocusedRowHandle = Enumerable.Range(0, v.DataRowCount).First(Function(i) CInt(v.GetRowCellValue(i, "TEKHARTEKFISID")) = id)
                Assert.Equal("CE", v.GetFocusedRowCellValue(f.colSTKACIK5.FieldName))
-               GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.GridControl2, {New KeyEventArgs(Keys.Enter)})
+               Dim odak = v.FocusedRowHandle
+               ' Enter as the message loop hands a key to the focused grid: pre-processing, then its window procedure.
+               Dim tus = Message.Create(f.GridControl2.InnerGrid.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero)
+               If Not f.GridControl2.InnerGrid.PreProcessMessage(tus) Then GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.GridControl2.InnerGrid, {tus})
+               Assert.Equal(odak, v.FocusedRowHandle)
                Assert.Contains(Application.OpenForms.OfType(Of DalneLor.FrmTeklif), Function(t) t.txtId.Text = id.ToString)
                Yetkili("YOK", Sub() Assert.Null(CType(DalneLor.Example.Host.FormAc("FrmTeklifKalList"), DalneLor.FrmTeklifKalList).GridControl2.DataSource))
            End Sub)

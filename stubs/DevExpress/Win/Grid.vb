@@ -27,6 +27,7 @@ Namespace DevExpress.XtraGrid
         Public Sub New()
             Controls.Add(InnerGrid)
             AddHandler InnerGrid.DoubleClick, Sub(s, e) OnDoubleClick(e)
+            AddHandler InnerGrid.KeyDown, Sub(s, e) OnKeyDown(e)
         End Sub
 
         Public Property MainView As BaseView
@@ -55,7 +56,7 @@ Namespace DevExpress.XtraGrid
         End Sub
     End Class
 
-    ''' <summary>The DataGridView of a grid control; Enter goes through the view (its KeyDown, EnterMoveNextColumn).</summary>
+    ''' <summary>The DataGridView of a grid control; Enter goes through the view (its KeyDown, EnterMoveNextColumn) and else stays on its row.</summary>
     Public Class GridTable
         Inherits DataGridView
         Friend EnterMovesNext As Func(Of Boolean)
@@ -77,8 +78,8 @@ Namespace DevExpress.XtraGrid
         End Function
 
         Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
-            If e.KeyData = Keys.Enter AndAlso EnterMovesNext IsNot Nothing AndAlso EnterMovesNext() Then
-                MoveNext()
+            If e.KeyData = Keys.Enter Then
+                If EnterMovesNext IsNot Nothing AndAlso EnterMovesNext() Then MoveNext()
                 Return True
             End If
             Return MyBase.ProcessDataGridViewKey(e)
