@@ -98,6 +98,25 @@ Public Class TeklifTests
     End Sub
 
     <Fact>
+    Public Sub OptionRowIsAddedPickedWhileItsEditorIsOpenAndDeleted()
+        Ui(Sub()
+               Dim f = Yeni()
+               Dim v = f.GridView2
+               f.btnOpsSatirEkle.PerformClick()
+               Dim g = f.GridControl2.InnerGrid
+               g.CurrentCell = g(g.Columns.Cast(Of DataGridViewColumn).First(Function(c) TryCast(c.Tag, DevExpress.XtraGrid.Columns.GridColumn)?.FieldName = "TEKHARSTKKOD").Index, v.FocusedRowHandle)
+               Assert.True(g.BeginEdit(False))
+               Diyalog(Of ObredexStokForms.FrmListStk)(Sub(d) d.Sec("OPS-TOZ"))
+               v.PressCellButton()
+               Assert.Equal("OPS-TOZ", g.EditingControl.Text)
+               g.EndEdit()
+               Assert.Equal({"OPS-TOZ 1 5800 5 5510"}, Satirlar(v))
+               f.btnOpsSatirSil.PerformClick()
+               Assert.Empty(Satirlar(v))
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub LineEditsRecomputeAndTheDiscountIsCappedWithoutPermission()
         Ui(Sub()
                Dim f = Yeni()

@@ -179,9 +179,12 @@ Namespace DevExpress.XtraReports.UI
         Public Property Sizing As ImageSizeMode
         Public Property ImageAlignment As ImageAlignment
 
+        ''' <summary>Prints its image, else the picture at ImageUrl when that file exists, else nothing.</summary>
         Friend Overrides Function Print(row As DataRow) As PageItem
-            Return New PageItem With {.ControlName = Name, .ImageUrl = Convert.ToString(Bound("ImageUrl", ImageUrl, row)),
-                .Image = ImageSource?.Image, .Svg = ImageSource?.Svg}
+            Dim url = Convert.ToString(Bound("ImageUrl", ImageUrl, row))
+            Dim image = ImageSource?.Image
+            If image Is Nothing AndAlso url <> "" AndAlso IO.File.Exists(url) Then image = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(url)))
+            Return New PageItem With {.ControlName = Name, .ImageUrl = url, .Image = image, .Svg = ImageSource?.Svg}
         End Function
     End Class
 

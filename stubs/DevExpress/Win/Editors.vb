@@ -368,7 +368,7 @@ Namespace DevExpress.XtraEditors
         End Function
 
         Private Sub ButtonPressed(b As EditorButton)
-            If b.IsDropDown OrElse b.Index = 0 Then ShowPopup()
+            If b.IsDropDown OrElse (b.Index = 0 AndAlso b.Kind <> ButtonPredefines.Delete) Then ShowPopup()
             PerformClick(b)
         End Sub
 

@@ -500,6 +500,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Private _focused As Integer = XtraGrid.GridControl.InvalidRowHandle
         Private _focusedRow As DataRow
         Private _sync As Boolean
+        Private _editorText As String
         Private ReadOnly _selected As New HashSet(Of DataRow)
         Private _cellButton As Button
         Private _cellEditors As New Dictionary(Of RepositoryItemButtonEdit, ButtonEdit)
@@ -548,6 +549,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             g.EnterMovesNext = Function() OptionsNavigation.EnterMoveNextColumn
             AddHandler g.CellFormatting, AddressOf GridCellFormatting
             AddHandler g.CellParsing, AddressOf GridCellParsing
+            AddHandler g.EditingControlShowing, Sub(s, e) _editorText = e.Control.Text
             AddHandler g.CellValueChanged, AddressOf GridCellValueChanged
             AddHandler g.CurrentCellChanged, AddressOf GridCurrentCellChanged
             AddHandler g.DataBindingComplete, Sub()
@@ -706,6 +708,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If value Is Nothing OrElse (TypeOf value Is String AndAlso CStr(value) = "" AndAlso dc.DataType IsNot GetType(String)) Then value = DBNull.Value
             r(fieldName) = value
             Grid?.InvalidateRow(rowHandle)
+            ' An open editor of that cell shows the value set by code and posts nothing of its own.
+            If Grid IsNot Nothing AndAlso Grid.IsCurrentCellInEditMode AndAlso Grid.CurrentCell.RowIndex = rowHandle AndAlso
+                TryCast(Grid.Columns(Grid.CurrentCell.ColumnIndex).Tag, GridColumn)?.FieldName = fieldName Then
+                Grid.RefreshEdit()
+                _editorText = Grid.EditingControl?.Text
+            End If
             RaiseEvent CellValueChanged(Me, New CellValueChangedEventArgs(rowHandle, ColumnOf(fieldName), r(fieldName)))
         End Sub
 
@@ -933,6 +941,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Private Sub GridCellValueChanged(sender As Object, e As DataGridViewCellEventArgs)
             If _sync OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+            ' An in-place editor that the user did not edit posts nothing.
+            If Grid.IsCurrentCellInEditMode AndAlso Grid.EditingControl IsNot Nothing AndAlso Grid.EditingControl.Text = _editorText Then Return
             Dim c = TryCast(Grid.Columns(e.ColumnIndex).Tag, GridColumn)
             If c Is Nothing Then Return
             RaiseEvent CellValueChanged(Me, New CellValueChangedEventArgs(e.RowIndex, c, GetRowCellValue(e.RowIndex, c.FieldName)))
