@@ -42,7 +42,6 @@ CREATE TABLE TMACTEKFIS (
 
 -- Quote lines, TEKHARSTKTIP 0 product, 1 option, 2 consumable. FrmListTeklif.vb, FrmTeklifKalList.vb, FrmTeklif.4.vb (liste, Eski), FrmTeklif.5.vb (delete), FrmTekSiparis.2.vb, FrmTekSiparis.3.vb, Islemler.vb
 CREATE TABLE TMACTEKHAR (
-    TEKHARID int IDENTITY(1,1) PRIMARY KEY NOT NULL,
     TEKHARTEKFISID int NOT NULL,
     TEKHARSIRANO int DEFAULT 0,
     TEKHARSTKTIP int NOT NULL DEFAULT 0,
@@ -60,7 +59,6 @@ CREATE TABLE TMACTEKHAR (
 
 -- Quote activities (module 1003). FrmListTeklif.vb, FrmTeklifKalList.vb (status), FrmTeklif.2.vb (activity tab), FrmTeklif.5.vb (delete), FrmTekSiparis.3.vb (won activity via ManageAktivite)
 CREATE TABLE TEKAKT (
-    TEKAKTID int IDENTITY(1,1) PRIMARY KEY NOT NULL,
     TEKAKTREFNO int NOT NULL,
     TEKAKTSIRANO int NOT NULL DEFAULT 0,
     TEKAKTMODUL int NOT NULL,
@@ -80,7 +78,6 @@ CREATE TABLE TEKAKT (
 
 -- People concerned by an activity. FrmTeklif.2.vb (activity tab join), FrmTeklif.5.vb (delete)
 CREATE TABLE TEKAKTILG (
-    TEKAKTILGID int IDENTITY(1,1) PRIMARY KEY NOT NULL,
     TEKAKTILGREFNO int NOT NULL,
     TEKAKTILGSIRANO int NOT NULL DEFAULT 0,
     TEKAKTILGMODUL int NOT NULL,
@@ -107,7 +104,6 @@ CREATE TABLE STKKART (
 
 -- Price lists: STKFIYNO 4 products domestic, 5 products abroad, 18 accessories domestic, 17 accessories abroad. FrmTeklif.3.vb (OpsSarfListe), FrmTeklif.4.vb (UrunGetir)
 CREATE TABLE STKFIYAT (
-    STKFIYID int IDENTITY(1,1) PRIMARY KEY NOT NULL,
     STKFIYSTKKOD nvarchar(30) NOT NULL,
     STKFIYNO int NOT NULL,
     STKFIYTUTAR decimal(18,4) DEFAULT 0,
@@ -116,7 +112,6 @@ CREATE TABLE STKFIYAT (
 
 -- Options (STKOPSTIP 1) and consumables (STKOPSTIP 2) of a product (STKOPSMAMKOD). FrmTeklif.3.vb (OpsSarfListe)
 CREATE TABLE TSTKOPSTAN (
-    STKOPSID int IDENTITY(1,1) PRIMARY KEY NOT NULL,
     STKOPSMAMKOD nvarchar(30) NOT NULL,
     STKOPSTIP int NOT NULL,
     STKOPSSTKKOD nvarchar(30) NOT NULL,
@@ -165,7 +160,6 @@ CREATE TABLE SATKART (
 
 -- Addresses of customers (ADRMODUL 2) and prospects (ADRMODUL 43), ADRKONU 1, ADRTIP and ADRITEMNO = the address number of the card. FrmTeklif.5.vb (AdresGetir)
 CREATE TABLE ADRESLER (
-    ADRID int IDENTITY(1,1) PRIMARY KEY NOT NULL,
     ADRMODUL int NOT NULL,
     ADRKONU int NOT NULL DEFAULT 1,
     ADRTIP int NOT NULL DEFAULT 1,
@@ -185,7 +179,6 @@ CREATE TABLE ADRESLER (
 
 -- Customer logos (RESIMMODUL 2 customers, 43 prospects, RESIMITEMNO 1). FrmTeklif.5.vb (ResimGetir), Islemler.vb (TeklifYazdir)
 CREATE TABLE RESIMLER (
-    RESIMID int IDENTITY(1,1) PRIMARY KEY NOT NULL,
     RESIMKOD nvarchar(30) NOT NULL,
     RESIMMODUL int NOT NULL,
     RESIMITEMNO int NOT NULL DEFAULT 1,
@@ -227,7 +220,6 @@ CREATE TABLE TDIZAYN (
 
 -- Special codes of a module's fields 1 to 3 (OZKODNO). stubs/Obredex/Forms (FrmListOzkod)
 CREATE TABLE TOZELKOD (
-    OZKODID int IDENTITY(1,1) PRIMARY KEY NOT NULL,
     OZKODMODUL int NOT NULL,
     OZKODNO int NOT NULL,
     OZKOD nvarchar(30) NOT NULL,
@@ -236,7 +228,6 @@ CREATE TABLE TOZELKOD (
 
 -- Order types (the order keeps FISTIPNO in SIPFISTIPI) per module and kind; FrmTekSiparis asks for (2, 1). stubs/Obredex/Forms (FrmSipFisTipList)
 CREATE TABLE TSIPFISTIP (
-    FISTIPID int IDENTITY(1,1) PRIMARY KEY NOT NULL,
     FISTIPMODUL int NOT NULL,
     FISTIPTUR int NOT NULL,
     FISTIPNO int NOT NULL,
@@ -254,7 +245,6 @@ CREATE TABLE TKULDETAY (
 
 -- Permissions per permission code: YETKIGRUP 'ObredexTeklif', YETKIADI the permission's name (Eski, Yazdir, BasimYetki, Listele, TeklifDuzenleme), YETKIIZIN 1 allows; no row refuses. Obredex.Yetki.Controls
 CREATE TABLE TKULYETKI (
-    YETKIID int IDENTITY(1,1) PRIMARY KEY,
     YETKIKOD nvarchar(20),
     YETKIGRUP nvarchar(30),
     YETKIADI nvarchar(50),
@@ -263,7 +253,6 @@ CREATE TABLE TKULYETKI (
 
 -- Captions per module (Obredex.Enums.Moduller) and kind (Titles.Type: 1 Code, 2 Description, 3 Other, 4 StokKart, 5 StokAciklama, 6 ModulAciklama, 7 Okuma, 8 EtaUrunEk). Obredex.Data.Eta.Titles
 CREATE TABLE TBASLIK (
-    BASID int IDENTITY(1,1) PRIMARY KEY,
     BASMODUL int,
     BASTIP int,
     BASSAHA1 nvarchar(50),
@@ -281,7 +270,6 @@ CREATE TABLE SATPLASIYER (
 
 -- Exchange rates per currency and date; the latest DOVSATIS of USD and EURO is used. Obredex.Views.DovizKurlari, FrmListDovizKod
 CREATE TABLE DOVIZKUR (
-    DOVID int IDENTITY(1,1) PRIMARY KEY,
     DOVKOD nvarchar(10),
     DOVTAR datetime,
     DOVALIS decimal(18,4),
@@ -293,12 +281,10 @@ CREATE TABLE TULKE (
     ULKEADI nvarchar(50) PRIMARY KEY
 );
 CREATE TABLE TIL (
-    ILID int IDENTITY(1,1) PRIMARY KEY,
     ILULKE nvarchar(50),
     ILADI nvarchar(50)
 );
 CREATE TABLE TILCE (
-    ILCEID int IDENTITY(1,1) PRIMARY KEY,
     ILCEIL nvarchar(50),
     ILCEADI nvarchar(50)
 );
@@ -338,7 +324,6 @@ CREATE TABLE SIPFIS (
 
 -- Order lines (SIPHARSIRANO from 1). TfonCommon ManageSiparis.CreateSiparis
 CREATE TABLE SIPHAR (
-    SIPHARID int IDENTITY(1,1) PRIMARY KEY,
     SIPHARREFNO int,
     SIPHARSIRANO int,
     SIPHARACIKLAMA nvarchar(500),

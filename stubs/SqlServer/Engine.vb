@@ -7,7 +7,6 @@ Public Class Session
     Public TranCount As Integer
     Public TranDesc As Long
     Public LastId As Object = DBNull.Value
-    Public NoCount As Boolean
 End Class
 
 ''' <summary>The outcome of one statement: a result set, a row count and/or a transaction change.</summary>
@@ -46,8 +45,6 @@ Public Module Db
         Conn.CreateFunction("like", Function(p As Object, v As Object) LikeFn(p, v))
         Conn.CreateFunction("TCAST", Function(a As Object()) Conv(a(0), ToStr(a(1))))
         Conn.CreateFunction("TDT", Function(v As Object) Conv(v, "datetime", True))
-        Conn.CreateFunction("GETDATE", Function() DateTime.Now.ToString(DateFmt, Inv))
-        Conn.CreateFunction("LEN", Function(v As Object) If(IsNull(v), Nothing, CObj(CLng(ToStr(v).TrimEnd(" "c).Length))))
         Conn.CreateFunction("SCOPE_IDENTITY", Function() Cur.LastId)
         Exec0("PRAGMA synchronous=NORMAL")
         Refresh()
@@ -114,16 +111,13 @@ Public Module Db
                     Dim ty As String = Nothing
                     If Not s.VarTypes.TryGetValue(st(1).T, ty) Then Throw New SqlError("Must declare the scalar variable """ & st(1).T & """.", 137)
                     s.Vars(st(1).T) = Eval(s, st.GetRange(3, st.Count - 3), ty)
-                ElseIf st.Count > 2 AndAlso st(1).Kw("NOCOUNT") Then
-                    s.NoCount = st(2).Kw("ON")
                 End If
             Case "BEGIN"
                 If st.Count < 2 OrElse Not st(1).Kw("TRAN", "TRANSACTION") Then Throw New SqlError("BEGIN ... END blocks are not supported by the SQL Server stand-in.")
                 res.Add(Tran(s, 5))
             Case "COMMIT" : res.Add(Tran(s, 7))
             Case "ROLLBACK" : res.Add(Tran(s, 8))
-            Case "PRINT", "USE"
-            Case "CREATE", "ALTER", "DROP" : Ddl(st)
+            Case "CREATE" : Ddl(st)
             Case "SELECT", "INSERT", "UPDATE", "DELETE", "WITH"
                 Dim r = Run(s, st)
                 If r IsNot Nothing Then res.Add(r)

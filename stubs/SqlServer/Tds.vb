@@ -56,7 +56,6 @@ Public Class Tds
                 Return False
             End Try
             type = h(0)
-            If (h(1) And 8) <> 0 Then s.NoCount = False
             Dim b((h(2) * 256 + h(3)) - 9) As Byte
             ns.ReadExactly(b, 0, b.Length)
             m.Write(b, 0, b.Length)
@@ -263,7 +262,7 @@ Public Class Tds
         For Each r In res
             EnvTran(r.Env)
             If r.Names IsNot Nothing Then Rows(r)
-            If r.Names IsNot Nothing OrElse r.Cmd <> 0 Then Done(If(rpc, &HFF, &HFD), If(s.NoCount, 1, &H11), r.Cmd, Math.Max(r.Count, 0))
+            If r.Names IsNot Nothing OrElse r.Cmd <> 0 Then Done(If(rpc, &HFF, &HFD), &H11, r.Cmd, Math.Max(r.Count, 0))
         Next
         If err IsNot Nothing Then
             Fail(err, If(rpc, &HFE, &HFD))

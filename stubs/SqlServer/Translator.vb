@@ -45,11 +45,9 @@ End Class
 Public Module Sql
     Public ReadOnly Keywords As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {
         "SELECT", "FROM", "WHERE", "AND", "OR", "NOT", "IN", "IS", "NULL", "AS", "ON", "JOIN", "LEFT", "RIGHT", "INNER",
-        "OUTER", "CROSS", "FULL", "GROUP", "ORDER", "BY", "HAVING", "UNION", "ALL", "DISTINCT", "TOP", "CASE", "WHEN",
+        "OUTER", "CROSS", "FULL", "GROUP", "ORDER", "BY", "HAVING", "ALL", "DISTINCT", "TOP", "CASE", "WHEN",
         "THEN", "ELSE", "END", "BETWEEN", "LIKE", "EXISTS", "INTO", "VALUES", "SET", "UPDATE", "DELETE", "INSERT", "DESC",
-        "ASC", "WITH", "LIMIT", "EXCEPT", "INTERSECT"}
-    ReadOnly Hints As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {
-        "NOLOCK", "READUNCOMMITTED", "UPDLOCK", "ROWLOCK", "HOLDLOCK", "TABLOCK", "XLOCK", "READPAST", "INDEX"}
+        "ASC", "WITH", "LIMIT"}
     ''' <summary>Declared type of each column name (normalised), over all tables.</summary>
     Public ReadOnly Cols As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
 
@@ -156,7 +154,7 @@ Public Module Sql
         Return r
     End Function
 
-    ''' <summary>Drops database and schema qualifiers (one database here) and table hints.</summary>
+    ''' <summary>Drops database and schema qualifiers (one database here) and NOLOCK hints.</summary>
     Public Sub Clean(ts As List(Of Tok))
         Dim i = 0
         While i < ts.Count
@@ -170,10 +168,10 @@ Public Module Sql
             If nm AndAlso t.U = "DBO" AndAlso Nx(ts, i + 1, ".") AndAlso (i = 0 OrElse Not ts(i - 1).IsOp(".")) Then
                 ts.RemoveRange(i, 2) : Continue While
             End If
-            If t.Kw("WITH") AndAlso Nx(ts, i + 1, "(") AndAlso i + 2 < ts.Count AndAlso Hints.Contains(ts(i + 2).T) Then
+            If t.Kw("WITH") AndAlso Nx(ts, i + 1, "(") AndAlso i + 2 < ts.Count AndAlso ts(i + 2).Kw("NOLOCK") Then
                 ts.RemoveRange(i, Close(ts, i + 1) - i + 1) : Continue While
             End If
-            If t.IsOp("(") AndAlso i > 0 AndAlso Nx(ts, i + 2, ")") AndAlso Hints.Contains(ts(i + 1).T) AndAlso ts(i - 1).IsName Then
+            If t.IsOp("(") AndAlso i > 0 AndAlso Nx(ts, i + 2, ")") AndAlso ts(i + 1).Kw("NOLOCK") AndAlso ts(i - 1).IsName Then
                 ts.RemoveRange(i, 3) : Continue While
             End If
             i += 1
@@ -203,16 +201,14 @@ Public Module Sql
         Dim first = cur(0), prev = cur(cur.Count - 1)
         Select Case t.U
             Case "SELECT"
-                If prev.Kw("UNION", "ALL", "EXCEPT", "INTERSECT") OrElse first.Kw("WITH") Then Return False
+                If first.Kw("WITH") Then Return False
                 Return Not (first.Kw("INSERT") AndAlso Not cur.Any(Function(x) x.Kw("VALUES", "SELECT")))
             Case "INSERT", "UPDATE", "DELETE"
                 Return Not prev.Kw("ON")
             Case "SET"
                 If first.Kw("UPDATE") AndAlso Not cur.Any(Function(x) x.Kw("SET")) Then Return False
                 Return Not prev.Kw("DELETE", "UPDATE")
-            Case "DROP", "ADD"
-                Return Not first.Kw("ALTER") AndAlso t.Kw("DROP")
-            Case "DECLARE", "CREATE", "ALTER", "EXEC", "EXECUTE", "PRINT", "BEGIN", "COMMIT", "ROLLBACK", "USE"
+            Case "DECLARE", "CREATE", "EXEC", "EXECUTE", "BEGIN", "COMMIT", "ROLLBACK"
                 Return True
         End Select
         Return False
@@ -321,15 +317,13 @@ Public Module Sql
                         d2 += ts(j).Dp
                         If d2 = 0 AndAlso ts(j).Kw("AS") Then Return NormType(String.Concat(ts.GetRange(j + 1, c - j - 1).Select(Function(x) x.T)))
                     Next
-                Case "ISNULL", "IFNULL", "COALESCE", "NULLIF", "MAX", "MIN", "SUM", "AVG", "ABS", "ROUND"
+                Case "ISNULL", "MAX"
                     For Each p In args
                         Dim x = Ty(ts, p(0), p(1), pt)
                         If x <> "" Then Return x
                     Next
-                Case "COUNT", "LEN" : Return "int"
+                Case "COUNT" : Return "int"
                 Case "SCOPE_IDENTITY" : Return "decimal(38,0)"
-                Case "GETDATE" : Return "datetime"
-                Case "SUBSTRING", "LTRIM", "RTRIM", "UPPER", "LOWER", "REPLACE" : Return "nvarchar"
             End Select
             Return ""
         End If
@@ -349,15 +343,13 @@ Public Module Sql
             i += 1
             If ts(i).IsOp("(") Then i = Close(ts, i)
             i += 1
-            If i < ts.Count AndAlso ts(i).Kw("PERCENT") Then i += 1
-            If i + 1 < ts.Count AndAlso ts(i).Kw("WITH") AndAlso ts(i + 1).Kw("TIES") Then i += 2
         End If
         Dim e = i, d = 0
         While e < ts.Count
             Dim t = ts(e)
             If d + t.Dp < 0 Then Exit While
             d += t.Dp
-            If d = 0 AndAlso (t.Kw("FROM", "WHERE", "GROUP", "ORDER", "UNION", "HAVING", "INTO", "EXCEPT", "INTERSECT", "LIMIT") OrElse t.IsOp(";")) Then Exit While
+            If d = 0 AndAlso (t.Kw("FROM", "WHERE", "GROUP", "ORDER", "HAVING", "INTO", "LIMIT") OrElse t.IsOp(";")) Then Exit While
             e += 1
         End While
         For Each p In Parts(ts, i, e - 1)
@@ -411,7 +403,7 @@ Public Module Sql
             If ts(e).IsOp("(") Then e = Close(ts, e)
             Dim lim = ts.GetRange(k + 1, e - k), j = i + 1, d = 0
             ts.RemoveRange(k, e - k + 1)
-            While j < ts.Count AndAlso d + ts(j).Dp >= 0 AndAlso Not (d = 0 AndAlso ts(j).Kw("UNION", "EXCEPT", "INTERSECT"))
+            While j < ts.Count AndAlso d + ts(j).Dp >= 0
                 d += ts(j).Dp : j += 1
             End While
             ts.Insert(j, New Tok(TK.Id, "LIMIT")) : ts.InsertRange(j + 1, lim)
