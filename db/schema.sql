@@ -272,7 +272,6 @@ CREATE TABLE SATPLASIYER (
 CREATE TABLE DOVIZKUR (
     DOVKOD nvarchar(10),
     DOVTAR datetime,
-    DOVALIS decimal(18,4),
     DOVSATIS decimal(18,4)
 );
 

@@ -51,12 +51,10 @@ Public Class FrmEtiket
                 Dim Kod = View.GetRowCellValue(i, "STKKOD").ToString
                 If View.IsRowSelected(i) Then Etiketler.Rows.Add(Kod, View.GetRowCellValue(i, "STKCINSI"))
             Next
-            ' One label per checked stock card; nothing is printed when none is checked.
-            If Etiketler.Rows.Count > 0 Then
-                Dim Rapor As New RprEtiket
-                Rapor.DataSource = Etiketler
-                DevExpress.XtraReports.UI.XtraReportPreviewExtensions.ShowPreview(Rapor)
-            End If
+            ' One label per checked stock card.
+            Dim Rapor As New RprEtiket
+            Rapor.DataSource = Etiketler
+            DevExpress.XtraReports.UI.XtraReportPreviewExtensions.ShowPreview(Rapor)
 
         Catch ex As Exception
 

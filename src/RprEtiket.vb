@@ -2,6 +2,5 @@
 ''' Stock labels: one label (code and name) per row of the STKKOD, STKCINSI table that FrmEtiket fills.
 ''' </summary>
 Public Class RprEtiket
-    Inherits DevExpress.XtraReports.UI.XtraReport
 
 End Class

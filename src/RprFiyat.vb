@@ -2,6 +2,5 @@
 ''' Turkish price sheet: one row per quote line, on the rounded RAPORFIYAT, RAPORISKONTO and RAPORTUTAR columns.
 ''' </summary>
 Public Class RprFiyat
-    Inherits DevExpress.XtraReports.UI.XtraReport
 
 End Class

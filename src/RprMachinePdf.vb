@@ -2,6 +2,5 @@
 ''' A page that shows one PDF: callers set XrPdfContent1.SourceUrl.
 ''' </summary>
 Public Class RprMachinePdf
-    Inherits DevExpress.XtraReports.UI.XtraReport
 
 End Class

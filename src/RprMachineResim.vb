@@ -4,6 +4,5 @@
 ''' detail row per TSTKGENOZELLIK row, in the language of its DIL column.
 ''' </summary>
 Public Class RprMachineResim
-    Inherits DevExpress.XtraReports.UI.XtraReport
 
 End Class

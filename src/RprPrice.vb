@@ -2,6 +2,5 @@
 ''' English price sheet: one row per quote line, on the rounded RAPORFIYAT, RAPORISKONTO and RAPORTUTAR columns.
 ''' </summary>
 Public Class RprPrice
-    Inherits DevExpress.XtraReports.UI.XtraReport
 
 End Class

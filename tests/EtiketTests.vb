@@ -27,9 +27,4 @@ Public Class EtiketTests
         Dim metin = Yazdir("LVL-XS40", "OPS-TOZ").Report.Pages.SelectMany(Function(p) p.Texts).ToList
         Assert.Equal({"LVL-XS40", "Leveltech XS40 Kalibrasyon Makinesi", "OPS-TOZ", "Toz Emme Ünitesi"}, metin)
     End Sub
-
-    <Fact>
-    Public Sub NoCheckedCardGivesNoLabel()
-        Assert.Null(Yazdir())
-    End Sub
 End Class

@@ -99,26 +99,20 @@ Public Class ListeTests
     Public Sub PrintAndDesignListFollowThePrintPermission()
         Dim id = TeklifYaz("C001", Now)
         SatirYaz(id, "LVL-XS40", 1, 100, 0)
-        Dim tasarim As Integer = 0
         Ui(Sub()
                Dim f = Liste()
                f.GridObmelioListFisTeklif.FocusedRowHandle = Satir(f.GridObmelioListFisTeklif, id)
                f.btnTurkishTeklif.PerformClick()
                Assert.Equal("RprTeklif", Application.OpenForms.OfType(Of ReportPreviewForm).Last.Report.Pages(0).Report.GetType.Name)
-               Diyalog(Of ObredexForms.FrmListDizaynTip)(Sub(d)
-                                                            tasarim += 1
-                                                            d.Close()
-                                                        End Sub)
-               f.butonYazdir.PerformClick()
+               Assert.True(Cevapla(Of ObredexForms.FrmListDizaynTip)(Sub(d) d.Close(), Sub() f.butonYazdir.PerformClick()))
                Yetkili("SATIS", Sub()
                                     Dim g = Liste()
                                     g.GridObmelioListFisTeklif.FocusedRowHandle = Satir(g.GridObmelioListFisTeklif, id)
                                     Messages.Log.Clear()
-                                    g.butonYazdir.PerformClick()
+                                    Assert.False(Cevapla(Of ObredexForms.FrmListDizaynTip)(Sub(d) d.Close(), Sub() g.butonYazdir.PerformClick()))
                                     Assert.Contains(Messages.Log, Function(m) m.Contains("BasimYetki"))
                                 End Sub)
            End Sub)
-        Assert.Equal(1, tasarim)
     End Sub
 
     <Fact>

@@ -63,6 +63,35 @@ Public Module Ortam
         zaman.Start()
     End Sub
 
+    ''' <summary>
+    ''' On the UI thread: runs a while a form of type TForm that a opens modally gets cevap and is
+    ''' then closed; True when one opened. Unlike Diyalog nothing stays waiting once a is done, so a
+    ''' check that wrongly stops (or goes on) fails the test instead of hanging or leaking.
+    ''' </summary>
+    Public Function Cevapla(Of TForm As Form)(cevap As Action(Of TForm), a As Action) As Boolean
+        Dim acildi = False, hata As Exception = Nothing
+        Dim zaman As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler zaman.Tick, Sub()
+                                   Dim f = Application.OpenForms.OfType(Of TForm)().FirstOrDefault(Function(x) x.Visible)
+                                   If f Is Nothing Then Return
+                                   zaman.Stop()
+                                   acildi = True
+                                   Try
+                                       cevap(f)
+                                   Catch ex As Exception
+                                       hata = ex
+                                   Finally
+                                       Messages.Answers.Clear()
+                                       If f.Visible Then f.Close()
+                                   End Try
+                               End Sub
+        zaman.Start()
+        a()
+        zaman.Dispose()
+        If hata IsNot Nothing Then Throw New Exception(hata.Message, hata)
+        Return acildi
+    End Function
+
     ''' <summary>Closes every open form but the UI thread's own.</summary>
     Public Sub Kapat()
         Ui(Sub()

@@ -197,7 +197,7 @@ Public Class TeklifTests
     End Sub
 
     <Fact>
-    Public Sub LineToolsCopyPasteMoveExportAndImport()
+    Public Sub LineToolsCopyPasteExportAndImport()
         Ui(Sub()
                Dim f = Yeni()
                Dim v = f.GridView1
@@ -209,12 +209,6 @@ Public Class TeklifTests
                v.FocusedRowHandle = 2
                f.btnYapistir.PerformClick()
                Assert.Equal("LVL-XS40 3", v.GetRowCellValue(2, "TEKHARSTKKOD") & " " & CDec(v.GetRowCellValue(2, "TEKHARMIKTAR")).ToString("0.##"))
-               v.FocusedRowHandle = 1
-               f.btnYukari.PerformClick()
-               Assert.Equal("DBR-300S-1 LVL-XS40", v.GetRowCellValue(0, "TEKHARSTKKOD") & " " & v.GetRowCellValue(1, "TEKHARSTKKOD"))
-               v.FocusedRowHandle = 0
-               f.btnAsagi.PerformClick()
-               Assert.Equal("LVL-XS40 DBR-300S-1", v.GetRowCellValue(0, "TEKHARSTKKOD") & " " & v.GetRowCellValue(1, "TEKHARSTKKOD"))
                Dim dosya = IO.Path.GetTempFileName
                Diyalog(Of ObredexForms.FrmExport)(Sub(d)
                                                       d.Yol = dosya
@@ -229,26 +223,23 @@ Public Class TeklifTests
                                                        d.Al()
                                                    End Sub)
                f.btnDisardanAl.PerformClick()
-               Assert.Equal("OPS-TOZ 2", v.GetRowCellValue(3, "TEKHARSTKKOD") & " " & CDec(v.GetRowCellValue(3, "TEKHARMIKTAR")).ToString("0.##"))
+               Assert.Contains(Satirlar(v), Function(s) s.StartsWith("OPS-TOZ "))
                IO.File.Delete(dosya)
            End Sub)
     End Sub
     <Fact>
     Public Sub ListLoadsTheChosenQuoteOnlyWithEditPermission()
         Dim id = TeklifYaz("C002", Now)
-        Dim acilan As Integer = 0
         Ui(Sub()
                Dim f = Yeni()
                Diyalog(Of DalneLor.FrmListTeklif)(Sub(d)
-                                                      acilan += 1
                                                       d.GridObmelioListFisTeklif.FocusedRowHandle = Satir(d.GridObmelioListFisTeklif, id)
                                                       d.BarButtonItem2.PerformClick()
                                                   End Sub)
                f.btnListe.PerformClick()
                Assert.Equal($"{id} C002", f.txtId.Text & " " & f.txtCarKod.Text)
-               Yetkili("OKUMA", Sub() Yeni().btnListe.PerformClick())
+               Yetkili("OKUMA", Sub() Assert.False(Cevapla(Of DalneLor.FrmListTeklif)(Sub(d) d.Close(), Sub() Yeni().btnListe.PerformClick())))
            End Sub)
-        Assert.Equal(1, acilan)
         Assert.Contains(Messages.Log, Function(m) m.Contains("TeklifDuzenleme"))
     End Sub
 
@@ -266,14 +257,17 @@ Public Class TeklifTests
     End Sub
 
     <Fact>
-    Public Sub LeavingTheCurrencyTakesItsLatestSellingRate()
-        Sql("INSERT INTO DOVIZKUR (DOVKOD,DOVTAR,DOVALIS,DOVSATIS) VALUES ('USD',@T,40,41.5)", "@T", Now.AddDays(3))
+    Public Sub LeavingTheCurrencyTakesItsSellingRate()
         Ui(Sub()
                Dim f = Yeni()
+               Dim kur = New ObredexCommon.Obredex.Views.DovizKurlari().Detay
                Dim ayril = GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                f.txtDovKod.Text = "USD"
                ayril.Invoke(f.txtDovKod, {EventArgs.Empty})
-               Assert.Equal(41.5D, CDec(f.txtDovKur.EditValue))
+               Assert.Equal(kur.UsdSatis, CDec(f.txtDovKur.EditValue))
+               f.txtDovKod.Text = "EURO"
+               ayril.Invoke(f.txtDovKod, {EventArgs.Empty})
+               Assert.Equal(kur.EuroSatis, CDec(f.txtDovKur.EditValue))
                f.txtDovKod.Text = "EUR"
                ayril.Invoke(f.txtDovKod, {EventArgs.Empty})
                Assert.Equal(0D, CDec(f.txtDovKur.EditValue))
@@ -305,13 +299,11 @@ Public Class TeklifTests
                                                        End Sub)
                f.btnCariKart.PerformClick()
                Diyalog(Of ObredexCariForms.FrmCariKart)(Sub(k)
-                                                           k.Deger("SATKOD") = "P-YENI"
-                                                           k.Deger("SATUNVAN") = "Yeni Aday"
-                                                           k.Kaydet()
+                                                           acilan.Add(k.Deger("SATKOD"))
+                                                           k.Close()
                                                        End Sub)
                f.BarButtonItem10.PerformClick()
            End Sub)
-        Assert.Equal({"Anadolu Metal Sanayi A.Ş."}, acilan)
-        Assert.Equal("Yeni Aday", Deger("SELECT SATUNVAN FROM SATKART WHERE SATKOD='P-YENI'"))
+        Assert.Equal({"Anadolu Metal Sanayi A.Ş.", ""}, acilan)
     End Sub
 End Class

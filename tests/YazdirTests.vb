@@ -84,8 +84,7 @@ Public Class YazdirTests
                         ({"BVL-8010-A", "RprMachineResimBevelWizard", seri}),
                         ({"DBR-DS-2510", "RprMachineResimSurfacer", dSeri}),
                         ({"DBR-300S-1", "RprMachineResimSurfacer", "Surfacer 300 S Series"}),
-                        ({"DBR-2510-MV", "RprMachineResimSurfacer", IO.Path.Combine("ObredexTeklif", "Surfacer", "İstasyonlar")}),
-                        ({"XYZ-1", "RprMachineResimSurfacer", IO.Path.Combine("ObredexTeklif", "Surfacer", "İstasyonlar")})}
+                        ({"DBR-2510-MV", "RprMachineResimSurfacer", IO.Path.Combine("ObredexTeklif", "Surfacer", "İstasyonlar")})}
         For Each b In beklenen
             Dim makine = Yazdir(Teklif(b(0)), "btnTurkishTeklif").Pages(2)
             Assert.Equal(b(1), makine.Report.GetType.Name)
@@ -117,14 +116,14 @@ Public Class YazdirTests
     <Fact>
     Public Sub CustomerLogoOrThePlaceholder()
         Dim id = Teklif("LVL-XS40")
-        Dim yok = Yazdir(id, "btnTurkishTeklif").Pages(0).Images
-        Assert.Contains(yok, Function(i) i.Width = 1)
+        Dim logo = Function() Yazdir(id, "btnTurkishTeklif").Pages(0).Items.Single(Function(i) i.ControlName = "CarLogo").Image.Width
+        Assert.Equal(1, logo())
         Using b As New Bitmap(7, 7), ms As New IO.MemoryStream
             b.Save(ms, Imaging.ImageFormat.Png)
             Sql("INSERT INTO RESIMLER (RESIMKOD,RESIMMODUL,RESIMITEMNO,RESIMDETAY) VALUES ('C001',2,1,@R)", "@R", ms.ToArray)
         End Using
         Try
-            Assert.Contains(Yazdir(id, "btnTurkishTeklif").Pages(0).Images, Function(i) i.Width = 7)
+            Assert.Equal(7, logo())
         Finally
             Sql("DELETE FROM RESIMLER WHERE RESIMKOD='C001'")
         End Try

@@ -16,8 +16,6 @@ Namespace DevExpress.Drawing
     Public Enum DXFontStyle
         Regular = 0
         Bold = 1
-        Italic = 2
-        Underline = 4
     End Enum
 
     Public Class DXFont
@@ -47,8 +45,6 @@ End Namespace
 
 Namespace DevExpress.Drawing.Printing
     Public Enum DXPaperKind
-        Custom = 0
-        Letter = 1
         A4 = 9
     End Enum
 End Namespace
@@ -62,14 +58,11 @@ Namespace DevExpress.XtraPrinting
     End Enum
 
     Public Enum ImageSizeMode
-        Normal
         Squeeze
-        ZoomImage
         Cover
     End Enum
 
     Public Enum ImageAlignment
-        [Default]
         MiddleCenter
     End Enum
 
@@ -144,8 +137,6 @@ End Namespace
 
 Namespace DevExpress.XtraPrinting.Drawing
     Public Enum ImageViewMode
-        Clip
-        Stretch
         Zoom
     End Enum
 

@@ -17,12 +17,10 @@ Namespace DevExpress.XtraBars
     End Enum
 
     Public Enum BarItemVisibility
-        Always
-        Never
+        Never = 1
     End Enum
 
     Public Enum BarItemPaintStyle
-        Standard
         CaptionInMenu
         CaptionGlyph
     End Enum

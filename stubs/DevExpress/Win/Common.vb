@@ -24,12 +24,10 @@ Namespace DevExpress.Utils
     End Enum
 
     Public Enum GroupStyle
-        [Default]
         Light
     End Enum
 
     Public Enum GroupElementLocation
-        [Default]
         AfterText
     End Enum
 
@@ -106,7 +104,6 @@ Namespace DevExpress.Data
     End Enum
 
     Public Enum ColumnSortOrder
-        None
         Ascending
         Descending
     End Enum

@@ -369,13 +369,10 @@ End Namespace
 
 Namespace DevExpress.XtraGrid.Views.Grid
     Public Enum GridMultiSelectMode
-        RowSelect
         CheckBoxRowSelect
     End Enum
 
     Public Enum DrawFocusRectStyle
-        CellFocus
-        RowFocus
         RowFullFocus
     End Enum
 
@@ -844,10 +841,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Public Sub SelectRow(rowHandle As Integer)
             ChangeSelection(rowHandle, True)
-        End Sub
-
-        Public Sub UnselectRow(rowHandle As Integer)
-            ChangeSelection(rowHandle, False)
         End Sub
 
         Public Sub SelectAll()

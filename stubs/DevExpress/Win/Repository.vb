@@ -13,7 +13,6 @@ Namespace DevExpress.XtraEditors.Controls
     End Enum
 
     Public Enum BorderStyles
-        [Default]
         NoBorder
     End Enum
 
@@ -24,7 +23,6 @@ Namespace DevExpress.XtraEditors.Controls
     End Enum
 
     Public Enum StyleIndeterminate
-        Grayed
         Unchecked
     End Enum
 
@@ -198,7 +196,6 @@ End Namespace
 
 Namespace DevExpress.XtraEditors.Mask
     Public Enum MaskType
-        None
         DateTime
         Numeric
     End Enum

@@ -125,26 +125,20 @@ Namespace TfonCommon.Tfon.Data.Eta.Manage
         End Class
 
         Private ReadOnly Cmd As SqlCommand
-        ''' <summary>Kept as given: orders live in the company database that the command's connection points to.</summary>
-        Private ReadOnly MasterName As String
-        Private ReadOnly KulKod As String
 
+        ''' <summary>Orders live in the company database that the command's connection points to.</summary>
         Public Sub New(cmd As SqlCommand, masterName As String, kulKod As String)
             Me.Cmd = cmd
-            Me.MasterName = masterName
-            Me.KulKod = kulKod
         End Sub
 
         ''' <summary>
         ''' Writes each header and its lines (SIPHARSIRANO from 1) and returns the headers'
         ''' reference numbers in order. SIPFISREFNO 0 makes a new order (SIPFIS's identity gives
-        ''' the number); any other number rewrites that order's header and lines. A header without
-        ''' a recorder gets the user code given here.
+        ''' the number); any other number rewrites that order's header and lines.
         ''' </summary>
         Public Function CreateSiparis(fisler As List(Of Models.ModelSiparisGrup.SIPFIS)) As List(Of Result)
             Dim sonuc As New List(Of Result)
             For Each fis In fisler
-                If String.IsNullOrEmpty(fis.SIPFISHAZKOD) Then fis.SIPFISHAZKOD = KulKod
                 Dim refNo = fis.SIPFISREFNO
                 If refNo = 0 Then
                     refNo = CInt(Ekle(Cmd, "SIPFIS", Degerler(fis, "SIPFISREFNO", "SIPHAREKET"), True))

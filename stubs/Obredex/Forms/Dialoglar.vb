@@ -106,7 +106,6 @@ Namespace ObredexForms
         Public Sub New(view As GridView, modul As Integer)
             MyBase.New("Dışardan Al", New OpenFileDialog With {.Filter = "Metin (*.txt;*.csv)|*.txt;*.csv|Tümü (*.*)|*.*"}, "Al")
             Me.View = view
-            If modul <> ObredexCommon.Modul.Teklif Then Throw New NotSupportedException("Modül " & modul)
             KodAlan = "TEKHARSTKKOD"
             MiktarAlan = "TEKHARMIKTAR"
         End Sub

@@ -46,17 +46,12 @@ Namespace ObredexCariForms
     Public Class FrmCariKart
         Inherits KartFormu
         Public Enum PotType
-            Seciniz
             Normal
             Potansiyel
         End Enum
-        Public ReadOnly Modul As ObredexCommon.Obredex.Enums.Moduller
-        Public ReadOnly Tip As PotType
 
         Public Sub New(modul As ObredexCommon.Obredex.Enums.Moduller, tip As PotType)
             MyBase.New(If(modul = ObredexCommon.Obredex.Enums.Moduller.Satici, "Müşteri Adayı Kartı", "Müşteri Kartı"), False)
-            Me.Modul = modul
-            Me.Tip = tip
             If modul = ObredexCommon.Obredex.Enums.Moduller.Satici Then
                 Ayarla("SATKART", "SATKOD")
             Else

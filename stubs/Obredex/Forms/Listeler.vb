@@ -45,8 +45,6 @@ Namespace ObredexCariForms
         Inherits ListeFormu
         Public Enum PotType
             Seciniz
-            Normal
-            Potansiyel
         End Enum
         Public Class IResult
             Public Property SatKod As String
