@@ -104,7 +104,7 @@ Public Class TeklifTests
                Dim v = f.GridView2
                f.btnOpsSatirEkle.PerformClick()
                Dim g = f.GridControl2.InnerGrid
-               g.CurrentCell = g(g.Columns.Cast(Of DataGridViewColumn).First(Function(c) TryCast(c.Tag, DevExpress.XtraGrid.Columns.GridColumn)?.FieldName = "TEKHARSTKKOD").Index, v.FocusedRowHandle)
+               g.CurrentCell = g(g.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.DataPropertyName = "TEKHARSTKKOD").Index, v.FocusedRowHandle)
                Assert.True(g.BeginEdit(False))
                Diyalog(Of ObredexStokForms.FrmListStk)(Sub(d) d.Sec("OPS-TOZ"))
                v.PressCellButton()

@@ -706,8 +706,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             r(fieldName) = value
             Grid?.InvalidateRow(rowHandle)
             ' An open editor of that cell shows the value set by code and posts nothing of its own.
-            If Grid IsNot Nothing AndAlso Grid.IsCurrentCellInEditMode AndAlso Grid.CurrentCell.RowIndex = rowHandle AndAlso
-                TryCast(Grid.Columns(Grid.CurrentCell.ColumnIndex).Tag, GridColumn)?.FieldName = fieldName Then
+            If Grid IsNot Nothing AndAlso Grid.IsCurrentCellInEditMode AndAlso Grid.CurrentCell.RowIndex = rowHandle AndAlso Grid.CurrentCell.OwningColumn.DataPropertyName = fieldName Then
                 Grid.RefreshEdit()
                 _editorText = Grid.EditingControl?.Text
             End If
