@@ -46,8 +46,7 @@ Public Class FrmEtiket
             Etiketler.Columns.Add("STKKOD")
             Etiketler.Columns.Add("STKCINSI")
             For i As Integer = 0 To View.DataRowCount - 1
-                ' A null STKKOD cell throws on ToString, and the Catch ends the whole loop without
-                ' notice.
+                ' Any error ends the whole loop, and the Catch shows it.
                 Dim Kod = View.GetRowCellValue(i, "STKKOD").ToString
                 If View.IsRowSelected(i) Then Etiketler.Rows.Add(Kod, View.GetRowCellValue(i, "STKCINSI"))
             Next
@@ -57,7 +56,7 @@ Public Class FrmEtiket
             DevExpress.XtraReports.UI.XtraReportPreviewExtensions.ShowPreview(Rapor)
 
         Catch ex As Exception
-
+            Islemler.Msg.Hata(ex)
         End Try
     End Sub
 

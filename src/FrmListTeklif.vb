@@ -63,6 +63,7 @@ ISNULL((SELECT TOP 1 TEKAKTDURUMU FROM TEKAKT WHERE TEKAKTREFNO=TEKFISID AND TEK
             ' Dt.Rows first.
             adp.Fill(Dt)
             GridControl1.DataSource = Dt
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
             Msg.Hata(ex)
         End Try
@@ -124,7 +125,7 @@ ISNULL((SELECT TOP 1 TEKAKTDURUMU FROM TEKAKT WHERE TEKAKTREFNO=TEKFISID AND TEK
             Dim lst As New FrmTeklif
             lst.ShowDialog()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -296,7 +297,7 @@ LEFT JOIN STKKART WITH (NOLOCK)
                 Islemler.TeklifYazdir(teklifId, e.Item.Name)
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
     Sub FisBaslikGetir()
@@ -336,7 +337,7 @@ LEFT JOIN STKKART WITH (NOLOCK)
                 Lst.ShowDialog()
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 End Class

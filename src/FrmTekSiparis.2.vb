@@ -47,12 +47,12 @@ Partial Public Class FrmTekSiparis
             dtrFis = komut.ExecuteReader
 
             If dtrFis.Read = True Then
-                ' A null date, delivery type or rate makes these conversions throw. The error is
-                ' shown and the fields after it stay unset.
+                ' A null date makes its conversion throw. The error is shown and the fields after
+                ' it stay unset. A missing delivery type or rate reads as 0.
                 txttar.EditValue = CDate(dtrFis("TEKFISTAR").ToString)
                 txtgecerliliksure.Text = dtrFis("TEKFISGECERLILIKSURE").ToString
                 txtevrno.Text = dtrFis("TEKFISEVRNO").ToString
-                txtteslimatsekli.EditValue = CInt(dtrFis("TEKFISTESLIMATSEKLI").ToString)
+                txtteslimatsekli.EditValue = If(dtrFis("TEKFISTESLIMATSEKLI").ToString = "", 0, CInt(dtrFis("TEKFISTESLIMATSEKLI").ToString))
                 txtMusteriTip.SelectedItem = dtrFis("TEKFISCARTIP").ToString
                 txtCarKod.Text = dtrFis("TEKFISCARKOD").ToString
                 txtCarUnvan.Text = dtrFis("TEKFISCARUNVAN").ToString
@@ -73,7 +73,7 @@ Partial Public Class FrmTekSiparis
                 txtOzkod1.Text = dtrFis("TEKFISOZKOD1").ToString.Trim
                 txtOzkod2.Text = dtrFis("TEKFISOZKOD2").ToString.Trim
                 txtOzkod3.Text = dtrFis("TEKFISOZKOD3").ToString.Trim
-                txtDovKur.EditValue = CDec(dtrFis("TEKFISDOVKUR").ToString)
+                txtDovKur.EditValue = If(dtrFis("TEKFISDOVKUR").ToString = "", 0, CDec(dtrFis("TEKFISDOVKUR").ToString))
                 txtDovKod.Text = dtrFis("TEKFISDOVKOD").ToString
                 txtCarKod.Text = dtrFis("TEKFISCARKOD").ToString.Trim
                 txtCarUnvan.Text = dtrFis("TEKFISCARUNVAN").ToString.Trim
@@ -86,6 +86,7 @@ Partial Public Class FrmTekSiparis
             End If
             Bekle = False
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
     End Sub
@@ -157,6 +158,7 @@ Partial Public Class FrmTekSiparis
                 ' code can move that row between the local and foreign branches.
                 GridView2.SetFocusedRowCellValue("TEKFISDOVKOD", liste.Result(0).DovKod)
             End If
+            liste.Dispose()
         Catch ex As Exception
         End Try
     End Sub

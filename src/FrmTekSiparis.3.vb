@@ -72,20 +72,22 @@ Partial Public Class FrmTekSiparis
             ' it.
             If CarOzelKod = "" Then
                 Msg.Mesaj("Lütfen Potansiyel Kartı Cari Karta Dönüştürünüz ...", True)
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Exit Sub
             End If
 
 Atla:
 
             ' Registered accounts take their exemption days from CARMUAFGUN, all others from
-            ' SATMUAFGUN. If no row is found, Muafiyet stays 0 and due dates become today.
+            ' SATMUAFGUN. If no row is found or the days are empty, Muafiyet stays 0 and due dates
+            ' become today.
             If CarTip = "Kayıtlı" Then
                 Cmd.CommandText = "SELECT top 1 * FROM CARKART WHERE CARKOD=@Kod"
                 Cmd.Parameters.Clear()
                 Cmd.Parameters.AddWithValue("@Kod", txtCarKod.Text.Trim)
                 Dr = Cmd.ExecuteReader
                 If Dr.Read Then
-                    Muafiyet = Dr("CARMUAFGUN").ToString
+                    Muafiyet = If(Dr("CARMUAFGUN").ToString = "", 0, CInt(Dr("CARMUAFGUN").ToString))
                     Dr.Close()
                 Else
                     Dr.Close()
@@ -96,7 +98,7 @@ Atla:
                 Cmd.Parameters.AddWithValue("@Kod", txtCarKod.Text.Trim)
                 Dr = Cmd.ExecuteReader
                 If Dr.Read Then
-                    Muafiyet = Dr("SATMUAFGUN").ToString
+                    Muafiyet = If(Dr("SATMUAFGUN").ToString = "", 0, CInt(Dr("SATMUAFGUN").ToString))
                     Dr.Close()
                 Else
                     Dr.Close()
@@ -188,7 +190,7 @@ Atla:
                     End If
                 Next
 
-                Dim TeslimatAdresi As String = txtteslimatsekli.EditValue.ToString
+                Dim TeslimatAdresi As String = If(txtteslimatsekli.EditValue, "").ToString
 
                 ' One header carries all lines. SIPFISEVRAKNO2 holds the quote number, which ties
                 ' the order back to its quote.
@@ -211,7 +213,7 @@ Atla:
                                                                                 .SIPFISULKE = txtUlke.Text.Trim,
                                                                                 .SIPFISIL = txtIl.Text.Trim,
                                                                                 .SIPFISILCE = txtIlce.Text.Trim,
-                                                                                .SIPFISACIKLAMA2 = txtteslimatsekli.EditValue.ToString,
+                                                                                .SIPFISACIKLAMA2 = If(txtteslimatsekli.EditValue, "").ToString,
                                                                                 .SIPFISADRSEVKTELEFON = txtTel.Text.Trim,
                                                                                 .SIPFISDOVKOD = txtDovKod.Text.Trim,
                                                                                 .SIPFISDOVKUR = If(txtDovKur.Text = "", 0, CType(txtDovKur.EditValue, Decimal)),
@@ -227,7 +229,7 @@ Atla:
                 Dim Sonuc As New List(Of Tfon.Data.Eta.Manage.ManageSiparis.Result)
                 Sonuc = ManageSiparis.CreateSiparis(Fis)
 
-                Miz.Siparis(SipRefno)
+                Miz.Siparis(Sonuc(0).RefNo)
 
                 ' Only the first result is used. Its reference number is shown in the box and used
                 ' by the link and note statements that follow.

@@ -95,13 +95,13 @@ Partial Public Class FrmTeklif
             tcmd_i.CommandText = "select TOP 1 * from TMACTEKFIS WITH(NOLOCK) WHERE TEKFISID='" & Id & "'"
             Dim tdre_i As SqlDataReader = tcmd_i.ExecuteReader
             If tdre_i.Read Then
-                ' TEKFISTAR, TEKFISTESLIMATSEKLI, TEKFISDOVKUR and TEKFISREVTAR must hold
-                ' convertible values. Otherwise the catch reports the error and the grids below
-                ' are not loaded.
+                ' TEKFISTAR and TEKFISREVTAR must hold convertible values. Otherwise the catch
+                ' reports the error and the grids below are not loaded. A missing delivery type or
+                ' rate reads as 0.
                 txtTar.EditValue = CDate(tdre_i("TEKFISTAR").ToString)
                 txtEvrNo.Text = tdre_i("TEKFISEVRNO").ToString
                 txtOdemeSekli.EditValue = tdre_i("TEKFISODEMESEKLI").ToString
-                txtteslimatsekli.EditValue = CInt(tdre_i("TEKFISTESLIMATSEKLI").ToString)
+                txtteslimatsekli.EditValue = If(tdre_i("TEKFISTESLIMATSEKLI").ToString = "", 0, CInt(tdre_i("TEKFISTESLIMATSEKLI").ToString))
                 txtTeslimatSure.Text = tdre_i("TEKFISTESLIMATSURE").ToString
                 txtGarantiSure.Text = tdre_i("TEKFISGARANTISURE").ToString
                 txtMusteriTip.SelectedItem = tdre_i("TEKFISCARTIP").ToString
@@ -126,7 +126,7 @@ Partial Public Class FrmTeklif
                 txtOzkod2.Text = tdre_i("TEKFISOZKOD2").ToString.Trim
                 txtOzkod3.Text = tdre_i("TEKFISOZKOD3").ToString.Trim
                 TeklifTipiniSessizAyarla(CInt(tdre_i("TEKFISTIPI")))
-                txtDovKur.EditValue = CDec(tdre_i("TEKFISDOVKUR").ToString)
+                txtDovKur.EditValue = If(tdre_i("TEKFISDOVKUR").ToString = "", 0, CDec(tdre_i("TEKFISDOVKUR").ToString))
                 txtDovKod.Text = tdre_i("TEKFISDOVKOD").ToString
                 txtGecerlilikSure.Text = tdre_i("TEKFISGECERLILIKSURE").ToString.Trim
                 txtSipNo.Text = tdre_i("TEKFISSIPREFNO").ToString

@@ -26,8 +26,8 @@ Partial Public Class FrmTeklif
     ''' </summary>
     Public Sub ResimGetir(ByVal CarKod As String, ByVal tip As String, picture As DevExpress.XtraEditors.PictureEdit)
 
+        Dim connection As SqlConnection = New SqlConnection(Baglan.ConnectionString)
         Try
-            Dim connection As SqlConnection = New SqlConnection(Baglan.ConnectionString)
 
             If connection.State = ConnectionState.Open Then connection.Close()
             connection.Open()
@@ -52,6 +52,8 @@ Partial Public Class FrmTeklif
 
         Catch ex As Exception
             picture.Image = My.Resources.Resources.ResimYok
+        Finally
+            connection.Dispose()
         End Try
 
     End Sub
@@ -286,7 +288,7 @@ SELECT TOP 1 * FROM ADRESLER WHERE ADRMODUL='" & ObredexCommon.Obredex.Enums.Mod
             End If
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 

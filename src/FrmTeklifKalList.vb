@@ -101,6 +101,7 @@ lEFT JOIN TMACTEKFIS WITH(NOLOCK)    ON TMACTEKFIS.TEKFISID = TMACTEKHAR.TEKHART
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
     End Sub
@@ -152,6 +153,7 @@ lEFT JOIN TMACTEKFIS WITH(NOLOCK)    ON TMACTEKFIS.TEKFISID = TMACTEKHAR.TEKHART
                 _teffrm.Show()
             End If
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 

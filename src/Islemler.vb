@@ -128,7 +128,7 @@ Module Islemler
             Return
         End If
 
-        Dim watermarkBitmap As Image = Image.FromFile(imagePath)
+        Dim watermarkBitmap As Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(imagePath)))
         Dim watermarkSource As DevExpress.XtraPrinting.Drawing.ImageSource =
             New DevExpress.XtraPrinting.Drawing.ImageSource(watermarkBitmap)
 
@@ -689,7 +689,7 @@ INNER JOIN TMACTEKHAR T2 WITH(NOLOCK) ON (T1.TEKFISID = T2.TEKHARTEKFISID) where
                 Dim sloganPath As String = GetTeklifAssetPath(machineBasePath, "Slogan.png")
                 ' Filigran: Sadece ilk sayfaya beyaz ekle (şeffaflık düzeltilmiş)
                 If System.IO.File.Exists(filigranPath) AndAlso combinedDocument.Pages.Count > 0 Then
-                    Dim watermarkBitmap01 As Image = Image.FromFile(filigranPath)
+                    Dim watermarkBitmap01 As Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(filigranPath)))
                     Dim watermarkSource01 As New DevExpress.XtraPrinting.Drawing.ImageSource(watermarkBitmap01)
 
                     ' İlk sayfaya filigran ekle
@@ -703,7 +703,7 @@ INNER JOIN TMACTEKHAR T2 WITH(NOLOCK) ON (T1.TEKFISID = T2.TEKHARTEKFISID) where
                 End If
                 ' Slogan: İlk hariç diğer sayfalara beyaz ekle (şeffaflık düzeltilmiş)
                 If System.IO.File.Exists(sloganPath) AndAlso combinedDocument.Pages.Count > 0 Then
-                    Dim watermarkBitmap02 As Image = Image.FromFile(sloganPath)
+                    Dim watermarkBitmap02 As Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(sloganPath)))
                     Dim watermarkSource02 As New DevExpress.XtraPrinting.Drawing.ImageSource(watermarkBitmap02)
 
                     ' Her sayfaya tekruk filigran ekle
@@ -808,7 +808,7 @@ INNER JOIN TMACTEKHAR T2 WITH(NOLOCK) ON (T1.TEKFISID = T2.TEKHARTEKFISID) where
 
                 ' Filigran: Sadece ilk sayfaya beyaz ekle (şeffaflık düzeltilmiş)
                 If System.IO.File.Exists(filigranPath) AndAlso combinedDocument.Pages.Count > 0 Then
-                    Dim watermarkBitmap As Image = Image.FromFile(filigranPath)
+                    Dim watermarkBitmap As Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(filigranPath)))
                     Dim watermarkSource As New DevExpress.XtraPrinting.Drawing.ImageSource(watermarkBitmap)
 
                     ' İlk sayfaya filigran ekle
@@ -822,7 +822,7 @@ INNER JOIN TMACTEKHAR T2 WITH(NOLOCK) ON (T1.TEKFISID = T2.TEKHARTEKFISID) where
                 End If
                 ' Slogan: İlk hariç diğer sayfalara beyaz ekle (şeffaflık düzeltilmiş)
                 If System.IO.File.Exists(sloganPath) AndAlso combinedDocument.Pages.Count > 0 Then
-                    Dim watermarkBitmap02 As Image = Image.FromFile(sloganPath)
+                    Dim watermarkBitmap02 As Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(sloganPath)))
                     Dim watermarkSource02 As New DevExpress.XtraPrinting.Drawing.ImageSource(watermarkBitmap02)
 
                     ' Her sayfaya tekruk filigran ekle
@@ -848,6 +848,8 @@ INNER JOIN TMACTEKHAR T2 WITH(NOLOCK) ON (T1.TEKFISID = T2.TEKHARTEKFISID) where
             ' Runs only when no exception occurred before it.
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Hata(ex)
         End Try
 
     End Sub

@@ -103,6 +103,30 @@ Public Class SiparisTests
     End Sub
 
     <Fact>
+    Public Sub QuoteWithoutDeliveryTypeRateOrExemptionDaysTurnsIntoAnOrder()
+        Sql("INSERT INTO CARKART (CARKOD,CARUNVAN,CARYETKILI,CARCALFLAG,CARKARALISTEFLAG,CARYAZADRNO,CARMUAFGUN) VALUES ('MUAFSIZ','Muafiyetsiz Firma','Kimse',1,0,1,NULL)")
+        Dim id = TeklifYaz("MUAFSIZ", Today)
+        SatirYaz(id, "LVL-XS40", 1, 100, 0)
+        Sql("UPDATE TMACTEKFIS SET TEKFISTESLIMATSEKLI=NULL, TEKFISDOVKUR=NULL WHERE TEKFISID=@ID", "@ID", id)
+        Dim ref = 0
+        Messages.Log.Clear()
+        Assert.True(Siparis(id, Sub(s)
+                                    Assert.Empty(Messages.Log)
+                                    Assert.Equal("MUAFSIZ Test Müşterisi Kayıtlı", String.Join(" ", s.txtCarKod.Text, s.txtCarUnvan.Text, s.CarTip))
+                                    s.txtAktivite.Text = "Not"
+                                    s.GridView2.SelectAll()
+                                    s.GridView2.SetRowCellValue(0, "TEKHARTERMINTAR", New Date(2031, 5, 6))
+                                    ' The user clears the delivery type too.
+                                    s.txtteslimatsekli.EditValue = Nothing
+                                    Messages.Log.Clear()
+                                    Assert.True(Kaydet(s, "1"))
+                                    Assert.Contains("Teklif Başarıyla Siparişe Dönüştürülmüştür ...", Messages.Log)
+                                    ref = CInt(s.txtSipRefno.Text)
+                                End Sub))
+        Assert.Equal(Today, CDate(Deger("SELECT SIPHARVADETAR FROM SIPHAR WHERE SIPHARREFNO=@R", "@R", ref)).Date)
+    End Sub
+
+    <Fact>
     Public Sub SaveStopsWithoutNoteSelectionOrDeliveryDate()
         Dim id = Teklif()
         Dim siparisler = Sayi("SELECT COUNT(*) FROM SIPFIS")

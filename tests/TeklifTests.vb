@@ -1,4 +1,4 @@
-Imports DevExpress.XtraGrid.Views.Grid
+﻿Imports DevExpress.XtraGrid.Views.Grid
 Imports ObredexCommon.Obredex.Editors
 
 ''' <summary>Jobs T1–T15: the quote editor FrmTeklif as the example opens it.</summary>
@@ -155,6 +155,17 @@ Public Class TeklifTests
                    enter.Invoke(f.txtCarKod, {New KeyEventArgs(Keys.Return)})
                    Assert.Equal("C001 Anadolu Metal Sanayi A.Ş. Organize Sanayi Bölgesi 5. Cad. Bursa", $"{f.txtCarKod.Text} {f.txtCarUnvan.Text} {f.txtAdr1.Text} {f.txtIl.Text}")
                    Assert.Equal(5, f.pngLogo.Image.Width)
+                   ' A form whose connections share a pool of one: a picture load that kept its
+                   ' connection would leave the next one waiting until it times out.
+                   Dim oturum = ObredexCommon.Islemler.Command.Connection
+                   Dim eski = oturum.ConnectionString
+                   oturum.ConnectionString = Baglanti & ";Max Pool Size=1;Connect Timeout=2"
+                   Dim h = Yeni()
+                   oturum.ConnectionString = eski
+                   For i = 1 To 2
+                       h.ResimGetir("C001", "Kayıtlı", h.pngLogo)
+                       Assert.Equal(5, h.pngLogo.Image.Width)
+                   Next
                    Dim g = Yeni()
                    g.txtCarKod.Text = "KAPALI1"
                    enter.Invoke(g.txtCarKod, {New KeyEventArgs(Keys.Return)})

@@ -130,7 +130,9 @@ Public Class YazdirTests
     End Sub
 
     <Fact>
-    Public Sub QuoteWithoutLinesPreviewsNothing()
+    Public Sub QuoteWithoutLinesPreviewsNothingAndSaysWhy()
+        ObredexCommon.Obredex.Editors.Messages.Log.Clear()
         Assert.Null(Yazdir(TeklifYaz("C001", Today), "btnTurkishTeklif"))
+        Assert.Single(ObredexCommon.Obredex.Editors.Messages.Log)
     End Sub
 End Class

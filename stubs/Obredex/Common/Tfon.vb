@@ -182,37 +182,27 @@ Namespace TfonCommon.Tfon.Data.Eta
         End Sub
 
         ''' <summary>
-        ''' Recomputes, through the caller's command, the balance of order refNo, or of every order
-        ''' when refNo is 0: line count, quantity, foreign amount, local amount (foreign amount
-        ''' times the line's rate, as it is without a rate), VAT and the total with VAT.
+        ''' Recomputes, through the caller's command, the balance of order refNo: line count,
+        ''' quantity, foreign amount, local amount (foreign amount times the line's rate, as it is
+        ''' without a rate), VAT and the total with VAT.
         ''' </summary>
         Public Sub Siparis(refNo As Integer)
-            Dim refler As New List(Of Integer)
-            If refNo <> 0 Then
-                refler.Add(refNo)
-            Else
-                For Each r As DataRow In Oku("SELECT SIPFISREFNO FROM SIPFIS", 0).Rows
-                    refler.Add(CInt(r(0)))
-                Next
-            End If
-            For Each no In refler
-                Dim satir = 0, miktar = 0D, dovTutar = 0D, tutar = 0D, kdv = 0D
-                For Each r As DataRow In Oku("SELECT SIPHARMIKTAR, SIPHARDOVTUTAR, SIPHARDOVKUR, SIPHARKDVYUZ FROM SIPHAR WHERE SIPHARREFNO=@Ref", no).Rows
-                    Dim kur = Sayi(r(2))
-                    Dim yerel = Sayi(r(1)) * If(kur = 0, 1, kur)
-                    satir += 1
-                    miktar += Sayi(r(0))
-                    dovTutar += Sayi(r(1))
-                    tutar += yerel
-                    kdv += yerel * Sayi(r(3)) / 100
-                Next
-                Cmd.CommandText = "DELETE FROM SIPMIZAN WHERE SIPMIZREFNO=@Ref"
-                Cmd.Parameters.AddWithValue("@Ref", no)
-                Cmd.ExecuteNonQuery()
-                Ekle(Cmd, "SIPMIZAN", New Dictionary(Of String, Object) From {
-                    {"SIPMIZREFNO", no}, {"SIPMIZSATIR", satir}, {"SIPMIZMIKTAR", miktar}, {"SIPMIZDOVTUTAR", dovTutar},
-                    {"SIPMIZTUTAR", tutar}, {"SIPMIZKDVTUTAR", kdv}, {"SIPMIZGENTOPLAM", tutar + kdv}}, False)
+            Dim satir = 0, miktar = 0D, dovTutar = 0D, tutar = 0D, kdv = 0D
+            For Each r As DataRow In Oku("SELECT SIPHARMIKTAR, SIPHARDOVTUTAR, SIPHARDOVKUR, SIPHARKDVYUZ FROM SIPHAR WHERE SIPHARREFNO=@Ref", refNo).Rows
+                Dim kur = Sayi(r(2))
+                Dim yerel = Sayi(r(1)) * If(kur = 0, 1, kur)
+                satir += 1
+                miktar += Sayi(r(0))
+                dovTutar += Sayi(r(1))
+                tutar += yerel
+                kdv += yerel * Sayi(r(3)) / 100
             Next
+            Cmd.CommandText = "DELETE FROM SIPMIZAN WHERE SIPMIZREFNO=@Ref"
+            Cmd.Parameters.AddWithValue("@Ref", refNo)
+            Cmd.ExecuteNonQuery()
+            Ekle(Cmd, "SIPMIZAN", New Dictionary(Of String, Object) From {
+                {"SIPMIZREFNO", refNo}, {"SIPMIZSATIR", satir}, {"SIPMIZMIKTAR", miktar}, {"SIPMIZDOVTUTAR", dovTutar},
+                {"SIPMIZTUTAR", tutar}, {"SIPMIZKDVTUTAR", kdv}, {"SIPMIZGENTOPLAM", tutar + kdv}}, False)
         End Sub
 
         Private Function Oku(sql As String, refNo As Integer) As DataTable
