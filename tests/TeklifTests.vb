@@ -160,8 +160,12 @@ Public Class TeklifTests
                    Dim oturum = ObredexCommon.Islemler.Command.Connection
                    Dim eski = oturum.ConnectionString
                    oturum.ConnectionString = Baglanti & ";Max Pool Size=1;Connect Timeout=2"
-                   Dim h = Yeni()
-                   oturum.ConnectionString = eski
+                   Dim h As DalneLor.FrmTeklif
+                   Try
+                       h = Yeni()
+                   Finally
+                       oturum.ConnectionString = eski
+                   End Try
                    For i = 1 To 2
                        h.ResimGetir("C001", "Kayıtlı", h.pngLogo)
                        Assert.Equal(5, h.pngLogo.Image.Width)
