@@ -1,6 +1,6 @@
 -- Tables and columns that DalneLor and its stand-ins read and write (T-SQL, run by stubs/SqlServer).
 
--- Quote headers. FrmListTeklif.vb, FrmTeklifKalList.vb, FrmTeklif.4.vb, FrmTeklif.5.vb, FrmTeklif.6.vb, FrmTekSiparis.2.vb, FrmTekSiparis.3.vb, Islemler.vb (TeklifYazdir), RprTeklif/RprInvoice fields
+-- Quote headers. FrmListTeklif.vb, FrmTeklifKalList.vb, FrmTeklif.QuoteAndLines.vb, FrmTeklif.Customer.vb, FrmTeklif.Toolbars.vb, FrmTekSiparis.Lines.vb, FrmTekSiparis.Save.vb, Islemler.vb (TeklifYazdir), RprTeklif/RprInvoice fields
 CREATE TABLE TMACTEKFIS (
     TEKFISID int IDENTITY(1,1) PRIMARY KEY NOT NULL,
     TEKFISTAR datetime,
@@ -40,7 +40,7 @@ CREATE TABLE TMACTEKFIS (
     TEKFISILKKULKOD nvarchar(20) DEFAULT ''
 );
 
--- Quote lines, TEKHARSTKTIP 0 product, 1 option, 2 consumable. FrmListTeklif.vb, FrmTeklifKalList.vb, FrmTeklif.4.vb (liste, Eski), FrmTeklif.5.vb (delete), FrmTekSiparis.2.vb, FrmTekSiparis.3.vb, Islemler.vb
+-- Quote lines, TEKHARSTKTIP 0 product, 1 option, 2 consumable. FrmListTeklif.vb, FrmTeklifKalList.vb, FrmTeklif.QuoteAndLines.vb (liste, Eski), FrmTeklif.Customer.vb (delete), FrmTekSiparis.Lines.vb, FrmTekSiparis.Save.vb, Islemler.vb
 CREATE TABLE TMACTEKHAR (
     TEKHARTEKFISID int NOT NULL,
     TEKHARSIRANO int DEFAULT 0,
@@ -57,7 +57,7 @@ CREATE TABLE TMACTEKHAR (
     TEKHARACIKLAMA nvarchar(500) DEFAULT ''
 );
 
--- Quote activities (module 1003). FrmListTeklif.vb, FrmTeklifKalList.vb (status), FrmTeklif.2.vb (activity tab), FrmTeklif.5.vb (delete), FrmTekSiparis.3.vb (won activity via ManageAktivite)
+-- Quote activities (module 1003). FrmListTeklif.vb, FrmTeklifKalList.vb (status), FrmTeklif.Setup.vb (activity tab), FrmTeklif.Customer.vb (delete), FrmTekSiparis.Save.vb (won activity via ManageAktivite)
 CREATE TABLE TEKAKT (
     TEKAKTREFNO int NOT NULL,
     TEKAKTSIRANO int NOT NULL DEFAULT 0,
@@ -76,7 +76,7 @@ CREATE TABLE TEKAKT (
     TEKAKTGUNCELLEMETAR datetime
 );
 
--- People concerned by an activity. FrmTeklif.2.vb (activity tab join), FrmTeklif.5.vb (delete)
+-- People concerned by an activity. FrmTeklif.Setup.vb (activity tab join), FrmTeklif.Customer.vb (delete)
 CREATE TABLE TEKAKTILG (
     TEKAKTILGREFNO int NOT NULL,
     TEKAKTILGSIRANO int NOT NULL DEFAULT 0,
@@ -85,7 +85,7 @@ CREATE TABLE TEKAKTILG (
     TEKAKTILGSATKOD nvarchar(20) DEFAULT ''
 );
 
--- Stock cards. FrmEtiket.vb, FrmListTeklif.vb, FrmTeklifKalList.vb, FrmTeklif.3.vb (OpsSarfListe, Sart), FrmTeklif.4.vb (UrunGetir), Islemler.vb (STOKCINS, STOKCINS2)
+-- Stock cards. FrmEtiket.vb, FrmListTeklif.vb, FrmTeklifKalList.vb, FrmTeklif.NewAndSave.vb (OpsSarfListe, Sart), FrmTeklif.QuoteAndLines.vb (UrunGetir), Islemler.vb (STOKCINS, STOKCINS2)
 CREATE TABLE STKKART (
     STKKOD nvarchar(30) PRIMARY KEY NOT NULL,
     STKCINSI nvarchar(200) DEFAULT '',
@@ -102,7 +102,7 @@ CREATE TABLE STKKART (
     STKOZKOD5 nvarchar(30) DEFAULT ''
 );
 
--- Price lists: STKFIYNO 4 products domestic, 5 products abroad, 18 accessories domestic, 17 accessories abroad. FrmTeklif.3.vb (OpsSarfListe), FrmTeklif.4.vb (UrunGetir)
+-- Price lists: STKFIYNO 4 products domestic, 5 products abroad, 18 accessories domestic, 17 accessories abroad. FrmTeklif.NewAndSave.vb (OpsSarfListe), FrmTeklif.QuoteAndLines.vb (UrunGetir)
 CREATE TABLE STKFIYAT (
     STKFIYSTKKOD nvarchar(30) NOT NULL,
     STKFIYNO int NOT NULL,
@@ -110,7 +110,7 @@ CREATE TABLE STKFIYAT (
     STKFIYISKYUZ1 decimal(18,4) DEFAULT 0
 );
 
--- Options (STKOPSTIP 1) and consumables (STKOPSTIP 2) of a product (STKOPSMAMKOD). FrmTeklif.3.vb (OpsSarfListe)
+-- Options (STKOPSTIP 1) and consumables (STKOPSTIP 2) of a product (STKOPSMAMKOD). FrmTeklif.NewAndSave.vb (OpsSarfListe)
 CREATE TABLE TSTKOPSTAN (
     STKOPSMAMKOD nvarchar(30) NOT NULL,
     STKOPSTIP int NOT NULL,
@@ -128,7 +128,7 @@ CREATE TABLE TSTKGENOZELLIK (
     STKGENDEGEREN nvarchar(200) DEFAULT ''
 );
 
--- Registered customers (type Kayıtlı), CARCALFLAG 0 = closed, CARKARALISTEFLAG 1 = blacklisted. FrmTeklif.4.vb (CariGetir), FrmTeklif.5.vb (search, AdresGetir), FrmTekSiparis.3.vb
+-- Registered customers (type Kayıtlı), CARCALFLAG 0 = closed, CARKARALISTEFLAG 1 = blacklisted. FrmTeklif.QuoteAndLines.vb (CariGetir), FrmTeklif.Customer.vb (search, AdresGetir), FrmTekSiparis.Save.vb
 CREATE TABLE CARKART (
     CARKOD nvarchar(30) PRIMARY KEY NOT NULL,
     CARUNVAN nvarchar(200) NOT NULL DEFAULT '',
@@ -144,7 +144,7 @@ CREATE TABLE CARKART (
     CAROZELKARTNO nvarchar(30) DEFAULT ''
 );
 
--- Prospects (any customer type other than 'Kayıtlı'). FrmTeklif.4.vb (CariGetir), FrmTeklif.5.vb (search, AdresGetir), FrmTekSiparis.3.vb
+-- Prospects (any customer type other than 'Kayıtlı'). FrmTeklif.QuoteAndLines.vb (CariGetir), FrmTeklif.Customer.vb (search, AdresGetir), FrmTekSiparis.Save.vb
 CREATE TABLE SATKART (
     SATKOD nvarchar(30) PRIMARY KEY NOT NULL,
     SATUNVAN nvarchar(200) NOT NULL DEFAULT '',
@@ -158,7 +158,7 @@ CREATE TABLE SATKART (
     SATYAZADRNO int DEFAULT 1
 );
 
--- Addresses of customers (ADRMODUL 2) and prospects (ADRMODUL 43), ADRKONU 1, ADRTIP and ADRITEMNO = the address number of the card. FrmTeklif.5.vb (AdresGetir)
+-- Addresses of customers (ADRMODUL 2) and prospects (ADRMODUL 43), ADRKONU 1, ADRTIP and ADRITEMNO = the address number of the card. FrmTeklif.Customer.vb (AdresGetir)
 CREATE TABLE ADRESLER (
     ADRMODUL int NOT NULL,
     ADRKONU int NOT NULL DEFAULT 1,
@@ -177,7 +177,7 @@ CREATE TABLE ADRESLER (
     ADREMAIL1 nvarchar(100) DEFAULT ''
 );
 
--- Customer logos (RESIMMODUL 2 customers, 43 prospects, RESIMITEMNO 1). FrmTeklif.5.vb (ResimGetir), Islemler.vb (TeklifYazdir)
+-- Customer logos (RESIMMODUL 2 customers, 43 prospects, RESIMITEMNO 1). FrmTeklif.Customer.vb (ResimGetir), Islemler.vb (TeklifYazdir)
 CREATE TABLE RESIMLER (
     RESIMKOD nvarchar(30) NOT NULL,
     RESIMMODUL int NOT NULL,
@@ -185,7 +185,7 @@ CREATE TABLE RESIMLER (
     RESIMDETAY varbinary(max)
 );
 
--- Payment types (the quote stores ODEMEACIKLAMA). FrmTeklif.2.vb
+-- Payment types (the quote stores ODEMEACIKLAMA). FrmTeklif.Setup.vb
 CREATE TABLE TTANODEME (
     ODEMEID int PRIMARY KEY NOT NULL,
     ODEMEACIKLAMA nvarchar(100) NOT NULL DEFAULT ''
@@ -197,7 +197,7 @@ CREATE TABLE TTANTESLIMAT (
     TESLIMATACIKLAMA nvarchar(100) NOT NULL DEFAULT ''
 );
 
--- Order notes: INSERT without a column list, 7 values, ACIKREFNO fifth (values '17',1,2,'',refno,1,contact). FrmTekSiparis.3.vb
+-- Order notes: INSERT without a column list, 7 values, ACIKREFNO fifth (values '17',1,2,'',refno,1,contact). FrmTekSiparis.Save.vb
 CREATE TABLE ACIKLAMALAR (
     ACIKMODUL int,
     ACIKKONU int,
@@ -235,7 +235,7 @@ CREATE TABLE TSIPFISTIP (
 );
 
 -- stand-in tables: ObredexCommon
--- Users (master database): the session reads KULYETKIKOD and KULSEVNO at login (ObredexCommon.Islemler.Giris); FrmTeklif.2.vb reads KULKOD, KULADI
+-- Users (master database): the session reads KULYETKIKOD and KULSEVNO at login (ObredexCommon.Islemler.Giris); FrmTeklif.Setup.vb reads KULKOD, KULADI
 CREATE TABLE TKULDETAY (
     KULKOD nvarchar(20) PRIMARY KEY,
     KULADI nvarchar(100),
@@ -288,7 +288,7 @@ CREATE TABLE TILCE (
     ILCEADI nvarchar(50)
 );
 
--- Order headers; SIPFISEVRAKNO2 holds the quote number. TfonCommon ManageSiparis.CreateSiparis (FrmTekSiparis.3.vb)
+-- Order headers; SIPFISEVRAKNO2 holds the quote number. TfonCommon ManageSiparis.CreateSiparis (FrmTekSiparis.Save.vb)
 CREATE TABLE SIPFIS (
     SIPFISREFNO int IDENTITY(1,1) PRIMARY KEY,
     SIPFISTAR datetime,

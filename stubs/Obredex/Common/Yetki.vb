@@ -15,7 +15,7 @@ Namespace ObredexCommon.Obredex.Enums
         MakineTeklif = 1003
     End Enum
 
-    ''' <summary>The quote permissions as FrmTeklif.4 names them unqualified; the same values as Yetki.ObredexTeklif.</summary>
+    ''' <summary>The quote permissions as FrmTeklif.QuoteAndLines names them unqualified; the same values as Yetki.ObredexTeklif.</summary>
     Public Enum ObredexTeklif
         Eski = 1
         Yazdir = 2
