@@ -161,10 +161,7 @@ Atla:
 
                         Dim DoviKod As String = dRow.Item("TEKFISDOVKOD").ToString.Trim
                         Dim DoviKur As Decimal = If(dRow.Item("TEKFISDOVKUR").ToString = "", 0, CDec(dRow.Item("TEKFISDOVKUR").ToString))
-                        Dim TuKdv As Decimal
-                        TuKdv = 0
                         Dim TuFiyat As Decimal = If(dRow.Item("TEKHARFIYAT").ToString = "", 0, CDec(dRow.Item("TEKHARFIYAT").ToString))
-                        Dim DoviTutar As Decimal = dRow.Item("TEKHARTUTAR")
                         Dim TopTutar As Decimal = dRow.Item("TEKHARTUTAR")
 
                         ' Each selected grid row becomes one order line. Unit "ADET", warehouse
@@ -189,8 +186,6 @@ Atla:
                                       })
                     End If
                 Next
-
-                Dim TeslimatAdresi As String = If(txtteslimatsekli.EditValue, "").ToString
 
                 ' One header carries all lines. SIPFISEVRAKNO2 holds the quote number, which ties
                 ' the order back to its quote.

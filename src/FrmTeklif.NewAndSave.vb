@@ -131,11 +131,6 @@ Partial Public Class FrmTeklif
 
     Private Sub secStkKod_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles secStkKod.ButtonClick
         Try
-            Dim ListeyeGetir As Integer = 0
-            Dim OzelKolon As String = ""
-            Dim OzelAlan1 As Decimal = 0
-            Dim OzelAlan2 As Decimal = 0
-
             Dim Frm As FrmListStk
             Frm = New FrmListStk(True)
 

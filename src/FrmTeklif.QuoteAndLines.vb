@@ -371,12 +371,6 @@ Partial Public Class FrmTeklif
                         Dim ukod As String = View.GetRowCellValue(e.RowHandle, "TEKHARSTKKOD").ToString
                         If ukod <> "" Then
                             UrunGetir(ukod, View)
-
-                            DtMamList.Rows.Clear()
-                            For i = 0 To GridView1.DataRowCount - 1
-                                Dim DataL As String = GridView1.GetRowCellValue(i, "TEKHARSTKKOD").ToString.Trim
-                            Next
-                            DtMamList.AcceptChanges()
                         Else
                             YanBekle = True
                             View.SetFocusedRowCellValue("TEKHARSTKCINS", "")

@@ -22,7 +22,6 @@ Partial Public Class FrmTeklif
 
     Private Bekle As Boolean = False
     Private YanBekle As Boolean = False
-    Dim DtMamList As New DataTable
     Dim Con As New Obredex.Convert
     Private TeklifTipiDegisiyor As Boolean = False
     Private ReadOnly Baglan As New SqlClient.SqlConnection(Command.Connection.ConnectionString)

@@ -102,9 +102,7 @@ Partial Public Class FrmTeklif
             ' A negative handle is not a data row, so no stock card is opened.
             If Me.GridView3.FocusedRowHandle < 0 Then Exit Sub
             Dim stokkodu = Me.GridView3.GetFocusedRowCellValue("TEKHARSTKKOD").ToString
-            Dim str As String
-            str = stokkodu.ToString
-            If str = "" Then Exit Sub
+            If stokkodu = "" Then Exit Sub
             Dim deskart As New ObredexStokForms.FrmDetayStk(stokkodu)
             deskart.ShowDialog()
         Catch ex As Exception
@@ -144,9 +142,7 @@ Partial Public Class FrmTeklif
             ' A negative handle is not a data row, so no stock card is opened.
             If Me.GridView2.FocusedRowHandle < 0 Then Exit Sub
             Dim stokkodu = Me.GridView2.GetFocusedRowCellValue("TEKHARSTKKOD").ToString
-            Dim str As String
-            str = stokkodu.ToString
-            If str = "" Then Exit Sub
+            If stokkodu = "" Then Exit Sub
             Dim deskart As New ObredexStokForms.FrmDetayStk(stokkodu)
             deskart.ShowDialog()
         Catch ex As Exception

@@ -571,26 +571,26 @@ INNER JOIN TMACTEKHAR T2 WITH(NOLOCK) ON (T1.TEKFISID = T2.TEKHARTEKFISID) where
             ' an extra, unused parameter.
             cmd.Parameters.AddWithValue("@RESIMKOD", If(carKod, String.Empty))
             If machineConfig.MachineType = "M1Lite" Then
-                Resim1.picMakineGorsel.ImageUrl = GetM1LiteMainImageUrl(machineBasePath, stkKod.ToString())
+                Resim1.picMakineGorsel.ImageUrl = GetM1LiteMainImageUrl(machineBasePath, stkKod)
             Else
-                Resim1.picMakineGorsel.ImageUrl = GetMachineImageUrl(machineConfig.MachineType, machineBasePath, "Makineler", stkKod.ToString())
+                Resim1.picMakineGorsel.ImageUrl = GetMachineImageUrl(machineConfig.MachineType, machineBasePath, "Makineler", stkKod)
             End If
             ' BevelWizard and M1Lite show parts and samples in the station slot. Other types use
             ' an İstasyonlar image there and parts -1 and -2.
             Select Case machineConfig.MachineType
                 Case "BevelWizard"
-                    Resim1.picIslenmemisParca.ImageUrl = GetMachineImageUrl(machineConfig.MachineType, machineBasePath, "Parçalar", stkKod.ToString(), "-1")
-                    Resim1.picIstasyon.ImageUrl = GetMachineImageUrl(machineConfig.MachineType, machineBasePath, "Parçalar", stkKod.ToString(), "-2")
-                    Resim1.picIslenmisParca.ImageUrl = GetMachineImageUrl(machineConfig.MachineType, machineBasePath, "Parçalar", stkKod.ToString(), "-3")
+                    Resim1.picIslenmemisParca.ImageUrl = GetMachineImageUrl(machineConfig.MachineType, machineBasePath, "Parçalar", stkKod, "-1")
+                    Resim1.picIstasyon.ImageUrl = GetMachineImageUrl(machineConfig.MachineType, machineBasePath, "Parçalar", stkKod, "-2")
+                    Resim1.picIslenmisParca.ImageUrl = GetMachineImageUrl(machineConfig.MachineType, machineBasePath, "Parçalar", stkKod, "-3")
                 Case "M1Lite"
-                    Resim1.picIslenmemisParca.ImageUrl = GetM1LiteSampleImageUrl(machineBasePath, stkKod.ToString(), 1)
-                    Resim1.picIstasyon.ImageUrl = GetM1LiteSampleImageUrl(machineBasePath, stkKod.ToString(), 2)
-                    Resim1.picIslenmisParca.ImageUrl = GetM1LiteSampleImageUrl(machineBasePath, stkKod.ToString(), 3)
-                    Resim1.picParca4.ImageUrl = GetM1LiteSampleImageUrl(machineBasePath, stkKod.ToString(), 4)
+                    Resim1.picIslenmemisParca.ImageUrl = GetM1LiteSampleImageUrl(machineBasePath, stkKod, 1)
+                    Resim1.picIstasyon.ImageUrl = GetM1LiteSampleImageUrl(machineBasePath, stkKod, 2)
+                    Resim1.picIslenmisParca.ImageUrl = GetM1LiteSampleImageUrl(machineBasePath, stkKod, 3)
+                    Resim1.picParca4.ImageUrl = GetM1LiteSampleImageUrl(machineBasePath, stkKod, 4)
                 Case Else
-                    Resim1.picIstasyon.ImageUrl = GetMachineImageUrl(machineConfig.MachineType, machineBasePath, "İstasyonlar", stkKod.ToString())
-                    Resim1.picIslenmemisParca.ImageUrl = GetMachineImageUrl(machineConfig.MachineType, machineBasePath, "Parçalar", stkKod.ToString(), "-1")
-                    Resim1.picIslenmisParca.ImageUrl = GetMachineImageUrl(machineConfig.MachineType, machineBasePath, "Parçalar", stkKod.ToString(), "-2")
+                    Resim1.picIstasyon.ImageUrl = GetMachineImageUrl(machineConfig.MachineType, machineBasePath, "İstasyonlar", stkKod)
+                    Resim1.picIslenmemisParca.ImageUrl = GetMachineImageUrl(machineConfig.MachineType, machineBasePath, "Parçalar", stkKod, "-1")
+                    Resim1.picIslenmisParca.ImageUrl = GetMachineImageUrl(machineConfig.MachineType, machineBasePath, "Parçalar", stkKod, "-2")
             End Select
 
             If dil = "btnTurkishTeklif" Then
@@ -606,7 +606,7 @@ INNER JOIN TMACTEKHAR T2 WITH(NOLOCK) ON (T1.TEKFISID = T2.TEKHARTEKFISID) where
                 End Try
 
                 OlcuUrl = GetOlcuPdfUrl(machineConfig.MachineType, machineBasePath, stkKod, "tr")
-                Dim xtraParam As String = GetOzellikBaslik(machineConfig.MachineType, stkKod.ToString())
+                Dim xtraParam As String = GetOzellikBaslik(machineConfig.MachineType, stkKod)
 
                 cmd.CommandText = "SELECT *,'TR' AS DIL FROM " & ObredexCommon.Islemler.SirketName & "..TSTKGENOZELLIK WHERE STKGENOZBASLIK=@STKGENOZBASLIK ORDER BY STKGENID ASC"
                 cmd.Parameters.AddWithValue("@STKGENOZBASLIK", If(xtraParam, String.Empty))
@@ -738,7 +738,7 @@ INNER JOIN TMACTEKHAR T2 WITH(NOLOCK) ON (T1.TEKFISID = T2.TEKHARTEKFISID) where
                 End Try
                 ' Same flow as the Turkish branch, with "en" files and English labels.
                 OlcuUrl = GetOlcuPdfUrl(machineConfig.MachineType, machineBasePath, stkKod, "en")
-                Dim xtraParam As String = GetOzellikBaslik(machineConfig.MachineType, stkKod.ToString())
+                Dim xtraParam As String = GetOzellikBaslik(machineConfig.MachineType, stkKod)
 
                 cmd.CommandText = "SELECT *,'EN' AS DIL FROM " & ObredexCommon.Islemler.SirketName & "..TSTKGENOZELLIK WHERE STKGENOZBASLIK=@STKGENOZBASLIK ORDER BY STKGENID ASC"
                 cmd.Parameters.AddWithValue("@STKGENOZBASLIK", If(xtraParam, String.Empty))
