@@ -302,7 +302,7 @@ Partial Public Class FrmTeklif
                 End If
             End If
 
-            Dim a As New ObredexForms.FrmListDizaynTip(100301, txtId.Text.Trim, "", 0)
+            Dim a As New ObredexForms.FrmListDizaynTip(Obredex.Enums.Design.Moduller.TTeklif, txtId.Text.Trim, "", 0)
             a.ShowDialog()
         Catch ex As Exception
         End Try
