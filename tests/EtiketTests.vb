@@ -1,7 +1,7 @@
 Imports DevExpress.XtraGrid.Views.Grid
 Imports DevExpress.XtraReports.UI
 
-''' <summary>Job E1: FrmEtiket prints a label for each checked stock card.</summary>
+''' <summary>FrmEtiket prints a label for each checked stock card.</summary>
 Public Class EtiketTests
     Implements IDisposable
 

@@ -3,7 +3,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Imports DevExpress.XtraReports.UI
 Imports ObredexCommon.Obredex.Editors
 
-''' <summary>Jobs L1–L8 (FrmListTeklif) and K1 (FrmTeklifKalList).</summary>
+''' <summary>The quote list (FrmListTeklif) and the quote line list (FrmTeklifKalList).</summary>
 Public Class ListeTests
     Implements IDisposable
 

@@ -1,7 +1,7 @@
 Imports ObredexCommon.Obredex.Editors
 Imports TfonOrderForms
 
-''' <summary>Jobs S1 and S2: FrmTekSiparis as FrmTeklif's Kazanıldı opens it for a saved quote.</summary>
+''' <summary>The order form FrmTekSiparis as FrmTeklif's Kazanıldı opens it for a saved quote.</summary>
 Public Class SiparisTests
     Implements IDisposable
 

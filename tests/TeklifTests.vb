@@ -1,7 +1,7 @@
 ﻿Imports DevExpress.XtraGrid.Views.Grid
 Imports ObredexCommon.Obredex.Editors
 
-''' <summary>Jobs T1–T15: the quote editor FrmTeklif as the example opens it.</summary>
+''' <summary>The quote editor FrmTeklif as the example opens it.</summary>
 Public Class TeklifTests
     Implements IDisposable
 

@@ -1,6 +1,6 @@
 Imports DevExpress.XtraReports.UI
 
-''' <summary>Job P1: Islemler.TeklifYazdir, the Turkish and the English quote document.</summary>
+''' <summary>Islemler.TeklifYazdir: the Turkish and the English quote document.</summary>
 Public Class YazdirTests
     Implements IDisposable
 
