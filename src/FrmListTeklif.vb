@@ -30,8 +30,8 @@ Public Class FrmListTeklif
     Sub New(ByVal formDialog_ As Boolean)
         FormDialog = formDialog_
         InitializeComponent()
-        Dim cariSektor As New Obredex.Data.PrileZo.Repository.TeslimatTipGrid(ObredexCommon.Islemler.Command)
-        GridColumn5.ColumnEdit = cariSektor
+        Dim repoTeslimatTipi As New Obredex.Data.PrileZo.Repository.TeslimatTipGrid(ObredexCommon.Islemler.Command)
+        GridColumn5.ColumnEdit = repoTeslimatTipi
     End Sub
 
     Sub PlasiyerGetir()

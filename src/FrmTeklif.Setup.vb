@@ -110,17 +110,17 @@ Partial Public Class FrmTeklif
             SaveRestore.EventObject(GridView4, Me.Name)
             ' Runs after the layout calls, so GridView1 starts with no column filter.
             GridView1.ClearColumnsFilter()
-            Dim FRM1 As New Obredex.Views.Grid(GridView1)
-            FRM1.VeriListeAyar(50)
-            Dim FRM2 As New Obredex.Views.Grid(GridView2)
-            Dim FRM3 As New Obredex.Views.Grid(GridView3)
-            Dim FRM4 As New Obredex.Views.Grid(GridView4)
-            FRM1.Indicator(50)
-            FRM2.Indicator(50)
-            FRM3.Indicator(50)
-            FRM2.VeriListeAyar(50)
-            FRM3.VeriListeAyar(50)
-            FRM4.ListeAyar(50, True)
+            Dim Grid1 As New Obredex.Views.Grid(GridView1)
+            Grid1.VeriListeAyar(50)
+            Dim Grid2 As New Obredex.Views.Grid(GridView2)
+            Dim Grid3 As New Obredex.Views.Grid(GridView3)
+            Dim Grid4 As New Obredex.Views.Grid(GridView4)
+            Grid1.Indicator(50)
+            Grid2.Indicator(50)
+            Grid3.Indicator(50)
+            Grid2.VeriListeAyar(50)
+            Grid3.VeriListeAyar(50)
+            Grid4.ListeAyar(50, True)
             ' Set after the layout calls, so GridColumn27 is hidden at this point and users cannot
             ' re-add it from the customization form.
             GridColumn27.Visible = False
@@ -158,10 +158,10 @@ Partial Public Class FrmTeklif
 INNER JOIN (select TEKAKTILGREFNO,TEKAKTILGKOD,TEKAKTILGSIRANO from " & SirketName & "..TEKAKTILG WHERE  TEKAKTILGSATKOD LIKE '%')SS
 ON SS.TEKAKTILGREFNO=TEKAKTREFNO AND SS.TEKAKTILGSIRANO=TEKAKTSIRANO WHERE  TEKAKTMODUL=" & Modul.Teklif & " AND TEKAKTREFNO=" & If(txtId.Text.Trim = "", 0, CInt(txtId.Text.Trim)) & "  
 AND cast(TEKAKTGUNCELLEMETAR as DATE) BETWEEN '" & CDate(txtTar.Text.Trim).ToString("yyyyMMdd") & "' AND '" & Donem & "1231'"
-            Dim DTCheck1 As New DataTable
-            Dim DASCheck1 As New SqlClient.SqlDataAdapter(cmd)
-            DASCheck1.Fill(DTCheck1)
-            GridControl4.DataSource = DTCheck1
+            Dim DtAktivite As New DataTable
+            Dim AdpAktivite As New SqlClient.SqlDataAdapter(cmd)
+            AdpAktivite.Fill(DtAktivite)
+            GridControl4.DataSource = DtAktivite
 
 
         Catch ex As Exception
