@@ -275,8 +275,8 @@ SELECT TOP 1 * FROM ADRESLER WHERE ADRMODUL='" & ObredexCommon.Obredex.Enums.Mod
                 Exit Sub
             End If
 
-            Dim Fiyat As New FrmListTeklif(True)
-            If Fiyat.ShowDialog() = DialogResult.OK Then
+            Dim TeklifListe As New FrmListTeklif(True)
+            If TeklifListe.ShowDialog() = DialogResult.OK Then
 
                 If Bekle = True Then
                     If Msg.Sor(Msg.AskAdd, True) = Windows.Forms.DialogResult.OK Then
@@ -284,7 +284,7 @@ SELECT TOP 1 * FROM ADRESLER WHERE ADRMODUL='" & ObredexCommon.Obredex.Enums.Mod
                         Exit Sub
                     End If
                 End If
-                Eski(Fiyat.Result(0).Id)
+                Eski(TeklifListe.Result(0).Id)
             End If
 
         Catch ex As Exception
@@ -442,8 +442,8 @@ AND TEKAKTILGMODUL='" & ObredexCommon.Obredex.Enums.Moduller.TeklifDuzeltme & "'
                 Dim SecKod As String = "" & GridView2.GetFocusedRowCellValue("TEKHARSTKKOD").ToString()
 
                 If SecKod <> "" Then
-                    Dim FrmEvrakTakip As New ObredexStokForms.FrmDetayStk(SecKod)
-                    FrmEvrakTakip.ShowDialog()
+                    Dim deskart As New ObredexStokForms.FrmDetayStk(SecKod)
+                    deskart.ShowDialog()
                 End If
 
             End If
@@ -632,8 +632,8 @@ AND TEKAKTILGMODUL='" & ObredexCommon.Obredex.Enums.Moduller.TeklifDuzeltme & "'
                 Dim SecKod As String = "" & GridView1.GetFocusedRowCellValue("TEKHARSTKKOD").ToString()
 
                 If SecKod <> "" Then
-                    Dim FrmEvrakTakip As New ObredexStokForms.FrmDetayStk(SecKod)
-                    FrmEvrakTakip.ShowDialog()
+                    Dim deskart As New ObredexStokForms.FrmDetayStk(SecKod)
+                    deskart.ShowDialog()
                 End If
 
             End If

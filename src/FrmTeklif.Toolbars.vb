@@ -194,11 +194,11 @@ Partial Public Class FrmTeklif
         End With
         Dim numara As Integer
         Try
-            Dim cmd As String
+            Dim panoMetni As String
             ' Line feeds and runs of three tabs are removed, then the text is split on carriage
             ' returns. For example, "A1<TAB>5<CR><LF>B2<CR><LF>" gives (A1, 5) and (B2, 0).
-            cmd = Clipboard.GetText.Replace(Chr(10), "").Replace(Chr(9) & Chr(9) & Chr(9), "")
-            Dim lines = cmd.Split(vbCr)
+            panoMetni = Clipboard.GetText.Replace(Chr(10), "").Replace(Chr(9) & Chr(9) & Chr(9), "")
+            Dim lines = panoMetni.Split(vbCr)
 
             For a = 0 To lines.Length - 1
                 Dim satirstr As String = lines(a).Replace(Chr(10), "")
