@@ -84,7 +84,7 @@ Partial Public Class FrmTeklif
         Try
             ' Without permission, Bekle is cleared so that closing the form does not ask about
             ' saving.
-            If Not Yetki.ObredexTeklif(ObredexTeklif.Eski, True) Then
+            If Not Yetki.ObredexTeklif(Obredex.Yetki.ObredexTeklif.Eski, True) Then
                 Bekle = False : Exit Sub
             End If
             If Baglan.State = ConnectionState.Open Then Baglan.Close()

@@ -14,15 +14,6 @@ Namespace ObredexCommon.Obredex.Enums
         TTeklif = 1003
         MakineTeklif = 1003
     End Enum
-
-    ''' <summary>The quote permissions as FrmTeklif.QuoteAndLines names them unqualified; the same values as Yetki.ObredexTeklif.</summary>
-    Public Enum ObredexTeklif
-        Eski = 1
-        Yazdir = 2
-        BasimYetki = 3
-        Listele = 4
-        TeklifDuzenleme = 5
-    End Enum
 End Namespace
 
 Namespace ObredexCommon.Obredex.Enums.Design
